@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Public WithEvents lstspgtgtnephews2 As System.Windows.Forms.ListBox
+    Public WithEvents lstspgtgtnephews1 As System.Windows.Forms.ListBox
+    Public WithEvents lstgtgtnephews2 As System.Windows.Forms.ListBox
+    Public WithEvents lstgtgtnephews1 As System.Windows.Forms.ListBox
+    Public WithEvents lstspgtnephews2 As System.Windows.Forms.ListBox
+    Public WithEvents lstspgtnephews1 As System.Windows.Forms.ListBox
+    Public WithEvents lstgtnephews2 As System.Windows.Forms.ListBox
+    Public WithEvents lstgtnephews1 As System.Windows.Forms.ListBox
+    Public WithEvents lstspnephews2 As System.Windows.Forms.ListBox
+    Public WithEvents lstspnephews1 As System.Windows.Forms.ListBox
+    Public WithEvents lstnephews2 As System.Windows.Forms.ListBox
+    Public WithEvents lstnephews1 As System.Windows.Forms.ListBox
+    Public WithEvents lstmatcousins2 As System.Windows.Forms.ListBox
+    Public WithEvents lstmatcousins1 As System.Windows.Forms.ListBox
+    Public WithEvents lstpatcousins2 As System.Windows.Forms.ListBox
+    Public WithEvents lstpatcousins1 As System.Windows.Forms.ListBox
+    Public WithEvents lstspparents As System.Windows.Forms.ListBox
+    Public WithEvents lstspsiblings As System.Windows.Forms.ListBox
+    Public WithEvents lstspgtgtnephews As System.Windows.Forms.ListBox
+    Public WithEvents lstspgtnephews As System.Windows.Forms.ListBox
+    Public WithEvents lstspnephews As System.Windows.Forms.ListBox
+    Public WithEvents lstfpatgtgrparents As System.Windows.Forms.ListBox
+    Public WithEvents lstfmatgtgrparents As System.Windows.Forms.ListBox
+    Public WithEvents lstmpatgtgrparents As System.Windows.Forms.ListBox
+    Public WithEvents lstmmatgtgrparents As System.Windows.Forms.ListBox
+    Public WithEvents lstgtgtnephews As System.Windows.Forms.ListBox
+    Public WithEvents lstgtgrchildren As System.Windows.Forms.ListBox
+    Public WithEvents lstmmotcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstfmotcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstmmatgruncles As System.Windows.Forms.ListBox
+    Public WithEvents lstfmatgruncles As System.Windows.Forms.ListBox
+    Public WithEvents lstmfatcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstffatcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstmpatgruncles As System.Windows.Forms.ListBox
+    Public WithEvents lstfpatgruncles As System.Windows.Forms.ListBox
+    Public WithEvents lstmotcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstfatcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstmatremcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstpatremcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstmatcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstpatcousins As System.Windows.Forms.ListBox
+    Public WithEvents lstmatgruncles As System.Windows.Forms.ListBox
+    Public WithEvents lstpatgruncles As System.Windows.Forms.ListBox
+    Public WithEvents lstmatuncles As System.Windows.Forms.ListBox
+    Public WithEvents lstpatuncles As System.Windows.Forms.ListBox
+    Public WithEvents lstgrchildren As System.Windows.Forms.ListBox
+    Public WithEvents lstgtnephews As System.Windows.Forms.ListBox
+    Public WithEvents lstchildren As System.Windows.Forms.ListBox
+End Class
