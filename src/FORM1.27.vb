@@ -175,9 +175,9 @@ Partial Friend Class Form1
 				
 				wfgtype = 1
 				ms = 0
-				Dim pennsr As System.Drawing.Font = New Font(options(5), textfontsize)
-				Dim penitsr As System.Drawing.Font = New Font(options(5), textfontsize, FontStyle.Italic)
-				Dim penit As System.Drawing.Font = New Font(options(5), titlefontsize, FontStyle.Italic)
+				Dim pennsr As System.Drawing.Font = New Font(CStr(options(5)), textfontsize)
+				Dim penitsr As System.Drawing.Font = New Font(CStr(options(5)), textfontsize, FontStyle.Italic)
+				Dim penit As System.Drawing.Font = New Font(CStr(options(5)), titlefontsize, FontStyle.Italic)
 				Dim pengr As System.Drawing.Graphics = CreateGraphics()
 				Dim gh As Single
 				arrangecols(lstpatcousins, lstpatcousins1, lstpatcousins2)
@@ -265,8 +265,8 @@ Partial Friend Class Form1
 						End If
 					End If
 				End If
-				pennsr2 = New Font(options(5), wfgfontsize)
-				penitsr2 = New Font(options(5), wfgfontsize, FontStyle.Italic)
+				pennsr2 = New Font(CStr(options(5)), wfgfontsize)
+				penitsr2 = New Font(CStr(options(5)), wfgfontsize, FontStyle.Italic)
 				' Widths are measured again with the font size finally chosen, which may be
 				' smaller than textfontsize.
 				widthneeded(wfgfontsize, 1)
@@ -323,9 +323,9 @@ Partial Friend Class Form1
 				End If
 				Exit Sub
 			ElseIf Grid3.Visible = True Then
-				Dim pengrsmall As System.Drawing.Font = New Font(options(5), textfontsize)
-				Dim penitsmall As System.Drawing.Font = New Font(options(5), textfontsize, FontStyle.Italic)
-				Dim penit As System.Drawing.Font = New Font(options(5), titlefontsize, FontStyle.Italic)
+				Dim pengrsmall As System.Drawing.Font = New Font(CStr(options(5)), textfontsize)
+				Dim penitsmall As System.Drawing.Font = New Font(CStr(options(5)), textfontsize, FontStyle.Italic)
+				Dim penit As System.Drawing.Font = New Font(CStr(options(5)), titlefontsize, FontStyle.Italic)
 				Dim pengr As System.Drawing.Graphics = CreateGraphics()
 				Dim avail As Single
 				toppage = tmarg * 100

@@ -102,7 +102,7 @@ Partial Friend Class Form1
         ' This runs only after the arrays and history have been reset.
         idlist2()
 
-        familysave = 0
+        savepafflag = 0
 
         ' Because of On Error Resume Next, this line is reached even if a step above fails, so the
         ' wait cursor does not stay on.

@@ -39,7 +39,7 @@ Partial Friend Class Form1
 		ufile = ufile + 1
 		GoTo Enableufile_Label
 Userufile_Label: 
-		surx = vbNullString
+		surx = Nothing
 		Cursor.Current = Cursors.Default
 		' After the first root, 33 and 34 become 35 and 36. Later calls then skip the reset block,
 		' so the id and family numbering carries on across all roots of one save.
@@ -143,7 +143,7 @@ ErrorHandler:
         If Err.Number = 7 Then
             MsgBox("Not enough memory to complete calculations!", MsgBoxStyle.Exclamation, "Insufficient Memory")
         End If
-        surx = vbNullString
+        surx = Nothing
         Cursor.Current = Cursors.Default
         ms = 0
         mnupafclosescreen.Enabled = True

@@ -67,7 +67,7 @@ nextload3:
         If Len(file2save) > 3 Then
             CMDialog1Save.FileName = file2save & ".bmp"
         Else
-            CMDialog1Save.FileName = Left(family, Len(family) - 3) & "bmp"
+            CMDialog1Save.FileName = VB.Left(family, Len(family) - 3) & "bmp"
         End If
         CMDialog1Save.InitialDirectory = filedir
         ' The dialog's own overwrite prompt is off because the code asks below, after the

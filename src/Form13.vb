@@ -194,9 +194,9 @@ showerror:
     End Sub
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
-        Dim fmt As New Font(options(5), textfontsize)
-        Dim fmtu As New Font(options(5), textfontsize, FontStyle.Italic)
-        Dim fmth As New Font(options(5), titlefontsize, FontStyle.Italic)
+        Dim fmt As New Font(CStr(options(5)), textfontsize)
+        Dim fmtu As New Font(CStr(options(5)), textfontsize, FontStyle.Italic)
+        Dim fmth As New Font(CStr(options(5)), titlefontsize, FontStyle.Italic)
         Dim res As Single
         Dim size As SizeF
         Dim rect As RectangleF

@@ -33,15 +33,8 @@ Module MODULE1B
     Public piccurx As Short
     Public piccury As Short
     Public wfgfontsize As Short
-    Public options() As Object
     Public task As String
 
-    ''' <summary>
-    ''' Indexed by col: the x of each column's centre line or edge line, used as the midpoint of
-    ''' printed text.
-    ''' </summary>
-    Public wgcolcentre() As Single
-    Public wgcoledge() As Single
 
     Public Sub prcentre(ByVal e As Printing.PrintPageEventArgs, ByRef col As Short, ByRef txt As String)
         ' The font is built before On Error Resume Next, so a bad font name in options(5) still

@@ -240,7 +240,7 @@ Partial Friend Class formsetup
         out1 = "The lower part of this form allows you to choose which items will appear on the printed ancestry trees.  Most (but not all) of the options also affect how trees are displayed on the screen (eg ID numbers always appear on the screen whether selected here or not).  You may also choose to limit the number of generations printed."
         out2 = "You can only select religious/foreign names if that option has been enabled in the religious/foreign names options form."
         out3 = "Ancestry trees are always adjusted to fit onto a single page - you will need to use a very small font size to show more than six generations on an A4 or letter sheet."
-        MsgBox(out1 & Chr$(10) & Chr$(10) & out2 & Chr$(10) & Chr$(10) & out3, , "                   Options for Ancestry Trees                ")
+        MsgBox(out1 & Chr(10) & Chr(10) & out2 & Chr(10) & Chr(10) & out3, , "                   Options for Ancestry Trees                ")
 
     End Sub
 
@@ -257,8 +257,8 @@ Partial Friend Class formsetup
 
         out4 = "You may also change the symbol used to show a marriage or partnership from the default value of 'm' either to one of the other suggestions, or by typing a character (or string of characters, for example 'wed') in the right hand box.  If you choose any character other than 'm' marriage date (if selected) will be prefixed with an 'm' to make it clear what the date refers to."
         ' The descendants help is split over three message boxes to keep each one readable.
-        ' Chr$(10) pairs leave a blank line between paragraphs.
-        MsgBox(out1 & Chr$(10) & Chr$(10) & out2, , "                   Options for Descendants Trees   -  1               ")
+        ' Chr(10) pairs leave a blank line between paragraphs.
+        MsgBox(out1 & Chr(10) & Chr(10) & out2, , "                   Options for Descendants Trees   -  1               ")
         MsgBox(out3, , "                   Options for Descendants Trees   -  2              ")
         MsgBox(out4, , "                   Options for Descendants Trees   -  3              ")
 
@@ -507,7 +507,7 @@ Label1:
         w4 = "You can also choose to print your trees using only black ink, or using colours (if you have a colour printer).  To print in colour, click on the colour button, and on the blocks of colour to choose the colours used for titles, names, and highlighted individuals."
         w5 = "Once you are satisfied with your choices, click on OK."
 
-        MsgBox(w1 & Chr$(10) & Chr$(10) & w2 & Chr$(10) & Chr$(10) & w4 & Chr$(10) & Chr$(10) & w5, , "            Choosing Font Names and Sizes                 ")
+        MsgBox(w1 & Chr(10) & Chr(10) & w2 & Chr(10) & Chr(10) & w4 & Chr(10) & Chr(10) & w5, , "            Choosing Font Names and Sizes                 ")
     End Sub
 
     Private Sub mnusettingsmargins_Click()
@@ -516,7 +516,7 @@ Label1:
         tab1 = "You set the margins for the printed output using this form.  If using continuous forms (useful for long descendants charts or traditional family trees), set the top and bottom margins to zero if using portrait orientation (set left and right margins to zero if printing a traditional family tree with landscape orientation).  For printing onto single sheets, set top and bottom margins to a non-zero value - this will ensure that Teltaro numbers the pages so that trees can be put together in the right order!"
         tab2 = "The most appropriate values for margins (particularly the right margin) depend on your printer and the font selected - so some trial and error may be required in finding the best settings.  You can use one of the pre-defined sets shown in the left two boxes (just click on a button - the values are then displayed in the right hand box), or you can enter values directly into the boxes in the right hand box."
 
-        MsgBox(tab1 & Chr$(10) & Chr$(10) & tab2 & Chr$(10) & Chr$(10) & "Click on OK when you have finished to keep the new settings, or on Cancel to ignore any changes.", , "       Setting the Margins     ")
+        MsgBox(tab1 & Chr(10) & Chr(10) & tab2 & Chr(10) & Chr(10) & "Click on OK when you have finished to keep the new settings, or on Cancel to ignore any changes.", , "       Setting the Margins     ")
     End Sub
 
     Private Sub Option1_CheckedChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)

@@ -1,0 +1,71 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class Form17
+#Region "Windows Form Designer generated code "
+	<System.Diagnostics.DebuggerNonUserCode()> Public Sub New()
+		MyBase.New()
+		'This call is required by the Windows Form Designer.
+		InitializeComponent()
+	End Sub
+	'Form overrides dispose to clean up the component list.
+	<System.Diagnostics.DebuggerNonUserCode()> Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
+		If Disposing Then
+			If Not components Is Nothing Then
+				components.Dispose()
+			End If
+		End If
+		MyBase.Dispose(Disposing)
+	End Sub
+	'Required by the Windows Form Designer
+	Private components As System.ComponentModel.IContainer
+	Public WithEvents Label1 As System.Windows.Forms.Label
+	Public WithEvents Text1 As System.Windows.Forms.TextBox
+	Public WithEvents cmdok As System.Windows.Forms.Button
+	Public WithEvents cmdcancel As System.Windows.Forms.Button
+	'NOTE: The following procedure is required by the Windows Form Designer
+	'It can be modified using the Windows Form Designer.
+	'Do not modify it using the code editor.
+	<System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
+Me.components = New System.ComponentModel.Container
+Me.Label1 = New System.Windows.Forms.Label
+Me.Text1 = New System.Windows.Forms.TextBox
+Me.cmdok = New System.Windows.Forms.Button
+Me.cmdcancel = New System.Windows.Forms.Button
+Me.SuspendLayout()
+Me.Label1.Location = New System.Drawing.Point(10, 15)
+Me.Label1.Name = "Label1"
+Me.Label1.Size = New System.Drawing.Size(120, 17)
+Me.Label1.Text = "Photo folder"
+Me.Text1.Location = New System.Drawing.Point(135, 12)
+Me.Text1.Name = "Text1"
+Me.Text1.Size = New System.Drawing.Size(375, 20)
+Me.Text1.Text = ""
+Me.cmdok.Location = New System.Drawing.Point(345, 46)
+Me.cmdok.Name = "cmdok"
+Me.cmdok.Size = New System.Drawing.Size(80, 26)
+Me.cmdok.Text = "OK"
+Me.cmdok.UseVisualStyleBackColor = True
+Me.cmdcancel.Location = New System.Drawing.Point(430, 46)
+Me.cmdcancel.Name = "cmdcancel"
+Me.cmdcancel.Size = New System.Drawing.Size(80, 26)
+Me.cmdcancel.Text = "Cancel"
+Me.cmdcancel.UseVisualStyleBackColor = True
+Me.Controls.Add(Me.Label1)
+Me.Controls.Add(Me.Text1)
+Me.Controls.Add(Me.cmdok)
+Me.Controls.Add(Me.cmdcancel)
+Me.AcceptButton = Me.cmdok
+Me.CancelButton = Me.cmdcancel
+Me.ClientSize = New System.Drawing.Size(520, 82)
+Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+Me.MaximizeBox = False
+Me.MinimizeBox = False
+Me.ShowInTaskbar = False
+Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+Me.Name = "Form17"
+Me.Text = "Change name of photo folder"
+Me.ResumeLayout(False)
+Me.PerformLayout()
+
+End Sub
+#End Region 
+End Class
