@@ -1,0 +1,48 @@
+Imports System.Windows.Forms
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Shared steps for the tests: a small GEDCOM tree written to a fresh folder, and the program's own
+' reload of a file (ms = -44 with CMDialog1Open.FileName set skips the open dialog).
+Module TestHelpers
+
+    Public Const SmallTree As String =
+        "0 HEAD" & vbCrLf &
+        "0 @I1@ INDI" & vbCrLf & "1 NAME John /Smith/" & vbCrLf & "1 SEX M" & vbCrLf & "1 BIRT" & vbCrLf & "2 DATE 1 JAN 1900" & vbCrLf & "2 PLAC Leeds" & vbCrLf & "1 FAMS @F1@" & vbCrLf &
+        "0 @I2@ INDI" & vbCrLf & "1 NAME Mary /Brown/" & vbCrLf & "1 SEX F" & vbCrLf & "1 FAMS @F1@" & vbCrLf &
+        "0 @I3@ INDI" & vbCrLf & "1 NAME Peter /Smith/" & vbCrLf & "1 SEX M" & vbCrLf & "1 BIRT" & vbCrLf & "2 DATE 5 MAR 1925" & vbCrLf & "1 FAMC @F1@" & vbCrLf & "1 FAMS @F2@" & vbCrLf &
+        "0 @I4@ INDI" & vbCrLf & "1 NAME Ann /Jones/" & vbCrLf & "1 SEX F" & vbCrLf & "1 FAMS @F2@" & vbCrLf &
+        "0 @I5@ INDI" & vbCrLf & "1 NAME Paul /Smith/" & vbCrLf & "1 SEX M" & vbCrLf & "1 FAMC @F2@" & vbCrLf &
+        "0 @F1@ FAM" & vbCrLf & "1 HUSB @I1@" & vbCrLf & "1 WIFE @I2@" & vbCrLf & "1 MARR" & vbCrLf & "2 DATE 3 JUN 1922" & vbCrLf & "1 CHIL @I3@" & vbCrLf &
+        "0 @F2@ FAM" & vbCrLf & "1 HUSB @I3@" & vbCrLf & "1 WIFE @I4@" & vbCrLf & "1 CHIL @I5@" & vbCrLf &
+        "0 TRLR" & vbCrLf
+
+    ' Writes the text as name in a new folder and returns its path.
+    Function WriteFile(ByVal name As String, ByVal text As String) As String
+        Dim dir As String = Path.Combine(Path.GetTempPath(), "fenvifen-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim file As String = Path.Combine(dir, name)
+        System.IO.File.WriteAllText(file, text)
+        Return file
+    End Function
+
+    ' Loads a GEDCOM file as the program reloads a recent file, and returns the main form.
+    Function LoadTree(ByVal file As String) As Form1
+        Dim f1 As Form1 = Fenvifen.My.Forms.Form1
+        savepafflag = 0
+        f1.CMDialog1Open.FileName = file
+        ms = -44
+        f1.mnuloadpaf_Click(f1.mnuloadpaf, EventArgs.Empty)
+        System.Windows.Forms.Application.DoEvents()
+        Return f1
+    End Function
+
+    Function Items(ByVal list As ListBox) As String
+        Dim all As String = ""
+        For Each o As Object In list.Items
+            all &= CStr(o) & vbLf
+        Next
+        Return all
+    End Function
+
+End Module
