@@ -8,7 +8,7 @@ Public Class LoadTests
         For Each who As String In {"John", "Mary", "Peter", "Ann", "Paul"}
             Assert.Contains(who, names)
         Next
-        Assert.Contains("tree.ged", f1.Label1.Text)
+        Assert.Equal("Gedcom format file tree.ged now in memory", f1.Label1.Text)
         Assert.Equal(5, CInt(ilast))
     End Sub
 

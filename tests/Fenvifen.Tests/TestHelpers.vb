@@ -17,13 +17,14 @@ Module TestHelpers
         "0 @F2@ FAM" & vbCrLf & "1 HUSB @I3@" & vbCrLf & "1 WIFE @I4@" & vbCrLf & "1 CHIL @I5@" & vbCrLf &
         "0 TRLR" & vbCrLf
 
-    ' Writes the text as name in a new folder and returns its path.
+    ' Writes the text as name in a new folder and returns its path, written with backslashes as
+    ' the program splits paths (MONO_IOMAP=all maps them to this machine's).
     Function WriteFile(ByVal name As String, ByVal text As String) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), "fenvifen-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         Dim file As String = Path.Combine(dir, name)
         System.IO.File.WriteAllText(file, text)
-        Return file
+        Return file.Replace("/", "\")
     End Function
 
     ' Loads a GEDCOM file as the program reloads a recent file, and returns the main form.
