@@ -95,4 +95,14 @@ Partial Friend Class Form1
 	Public WithEvents mnuscrollindi As System.Windows.Forms.ToolStripMenuItem
 	Public WithEvents mnuscrollfam As System.Windows.Forms.ToolStripMenuItem
 #End Region
+	Private Sub Form1_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Load
+		Main_Renamed()
+		Label2.Text = "Please select from the menu or toolbar"
+	End Sub
+	' Closing the window does what File > Exit does: mnufilequit_Click ends the program, and
+	' returns only when the user chooses to stay.
+	Private Sub Form1_FormClosing(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+		mnufilequit_Click(mnufilequit, New System.EventArgs())
+		eventArgs.Cancel = True
+	End Sub
 End Class

@@ -301,8 +301,12 @@ badinput:
     End Sub
 
     Sub Main_Renamed()
-
-
+        ' Start-up: every copy is the introductory version (nothing records a registration), the
+        ' program's folder is the one saves warn against, then default options and recent files.
+        intro = "true"
+        initdir = My.Application.Info.DirectoryPath
+        initialoptions()
+        GetRecentFiles()
     End Sub
 
     Sub setoptions()
