@@ -116,7 +116,7 @@ Partial Friend Class Form1
 			PageSetupDialog1.PageSettings = PrintPageSettings
 			With PageSetupDialog1
 				.Document = PrintDocument1
-				.PageSettings = PrintDocument1.DefaultPageSettings
+				.PageSettings = PrintPageSettings
 			End With
 			PageSetupDialog1.ShowDialog()
 			' The page settings are read back whatever button closed the dialog.
@@ -133,6 +133,8 @@ Partial Friend Class Form1
 			rmargmm = 25.4 * rmarg
 			tmargmm = 25.4 * tmarg
 			bmargmm = 25.4 * bmarg
+			' options(1) to (4) keep the margins in the .FTR, and setoptions reads them back.
+			options(1) = lmarg : options(2) = tmarg : options(3) = rmarg : options(4) = bmarg
 			
 			curname = PrintPageSettings.PaperSize.PaperName
 			curorient = "portrait"

@@ -6,7 +6,7 @@ Friend Class Form12
 	
 	Private Sub cmdcancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdcancel.Click
 		
-		Me.Hide()
+		Me.Close()
 		
 	End Sub
 	
@@ -109,7 +109,7 @@ Friend Class Form12
 		' lsthidden follows lstfound's selection, so its text is the index to select in Form1.
 		lsthidden.SelectedIndex() = lstfound.SelectedIndex()
 		Label2.Text = ""
-		Me.Hide()
+		Me.Close()
 		
 		' The list shown now must be the one searched, or the stored index points into the other
 		' list.

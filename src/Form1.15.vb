@@ -404,6 +404,7 @@ Partial Friend Class Form1
             ' scanned, and existing marriages are left untouched.
             If f(0, j) = 0 Then
                 f(0, j) = 1
+                savepafflag = 1
             End If
         Next j
         Cursor.Current = System.Windows.Forms.Cursors.Default
@@ -430,6 +431,7 @@ Partial Friend Class Form1
                 End If
                 If answer = 6 Then
                     f(0, j) = 1
+                    savepafflag = 1
                 End If
             End If
         Next j

@@ -482,6 +482,7 @@ Partial Friend Class Form1
         Me.mnufavcombo1.Name = "mnufavcombo1"
         Me.mnufavcombo1.Size = New System.Drawing.Size(160, 150)
         Me.mnufavcombo1.Sorted = True
+        AddHandler Me.mnufavcombo1.ComboBox.SelectionChangeCommitted, AddressOf Me.mnufavcombo1_Click
         '
         'mnuindi
         '
@@ -915,7 +916,7 @@ Partial Friend Class Form1
         Me.Picture2.Controls.Add(Me.GroupBox3)
         Me.Picture2.Controls.Add(Me.GroupBox2)
         Me.Picture2.Controls.Add(Me.GroupBox1)
-        Me.Picture2.Controls.Add(Me.Command9)
+        Me.GroupBox5.Controls.Add(Me.Command9)
         Me.Picture2.Controls.Add(Me.Label3)
         Me.Picture2.Controls.Add(Me.Command14)
         Me.Picture2.Controls.Add(Me.Frame2)

@@ -73,6 +73,8 @@ setdialog:
                 Label2.Text = "Saving Cancelled ... please select from the menu or toolbar"
                 Exit Sub
             End If
+            ' Mono's dialog gives "/" between folders, and the code below splits the name on "\".
+            CMDialog1Save.FileName = Replace(CMDialog1Save.FileName, "/", "\")
             ' proceed stays 1 when the file is new, so no backup is made. Yes (6) asks for a
             ' backup, No (7) and Cancel (2) reopen the dialog.
             proceed = 1
@@ -282,7 +284,7 @@ checkbirth2b:
                     If returntext = "acceptall" Then
                         GoTo okbirth2b
                     ElseIf returntext = "transferall" Then
-                        notes1(n) = notes1(n) & " b " & Trim(Form11.Text1.Text)
+                        notes1(n) = notes1(n) & " b " & Trim(shortdate)
                         shortdate = ""
                         birthd(n) = ""
                         GoTo okbirth2b
@@ -291,14 +293,14 @@ checkbirth2b:
                     Form11.Label1.Text = "Birth date " & vbCrLf & vbLf & Trim(shortdate) & vbCrLf & vbLf & " for " + znam + " not recognisable!!"
                     Form11.Text1.Text = Trim(shortdate)
                     Form11.ShowDialog()
-                    ' "retry" rechecks the edited text. "transfer" moves it into the notes and
-                    ' blanks the date. Any other choice keeps the edited text as the date,
-                    ' recognised or not.
+                    ' "retry" rechecks the edited text. "transfer" and "transferall" move it into
+                    ' the notes and blank the date. Any other choice keeps the edited text as the
+                    ' date, recognised or not.
                     If returntext = "retry" Then
                         shortdate = Form11.Text1.Text
                         GoTo checkbirth2b
                     End If
-                    If returntext = "transfer" Then
+                    If returntext = "transfer" Or returntext = "transferall" Then
                         notes1(n) = notes1(n) & " b " & Trim(Form11.Text1.Text)
                         shortdate = ""
                         birthd(n) = ""
@@ -324,7 +326,7 @@ checkdeath2c:
                     If returntext = "acceptall" Then
                         GoTo okdeath2c
                     ElseIf returntext = "transferall" Then
-                        notes1(n) = notes1(n) & " d " & Trim(Form11.Text1.Text)
+                        notes1(n) = notes1(n) & " d " & Trim(deathprompt)
                         deathprompt = ""
                         deathd(n) = ""
                         GoTo okdeath2c
@@ -337,8 +339,8 @@ checkdeath2c:
                         deathprompt = Form11.Text1.Text
                         GoTo checkdeath2c
                     End If
-                    If returntext = "transfer" Then
-                        notes1(n) = notes1(n) & " " & Trim(Form11.Text1.Text)
+                    If returntext = "transfer" Or returntext = "transferall" Then
+                        notes1(n) = notes1(n) & " d " & Trim(Form11.Text1.Text)
                         deathprompt = ""
                         deathd(n) = ""
                     Else
@@ -588,7 +590,7 @@ checkdate3c:
                     If returntext = "acceptall" Then
                         GoTo okdate3c
                     ElseIf returntext = "transferall" Then
-                        fmnotes(y) = fmnotes(y) & " m " & Trim(Form11.Text1.Text)
+                        fmnotes(y) = fmnotes(y) & " m " & Trim(firstname)
                         firstname = ""
                         fmarrd(y) = ""
                         GoTo okdate3c
@@ -601,7 +603,7 @@ checkdate3c:
                         firstname = Form11.Text1.Text
                         GoTo checkdate3c
                     End If
-                    If returntext = "transfer" Then
+                    If returntext = "transfer" Or returntext = "transferall" Then
                         fmnotes(y) = fmnotes(y) & " m " & Trim(Form11.Text1.Text)
                         firstname = ""
                         fmarrd(y) = ""
@@ -665,7 +667,9 @@ Savepaf6:
         Next z
 
         ' Reading each item needs it to be selected, so the last item is left selected. Items with
-        ' a numeric value fill options(60) upward.
+        ' a numeric value fill options(60) upward, after favourites removed since the last save
+        ' are cleared from options(60) to (69).
+        For y = 60 To 69 : options(y) = "" : Next y
         If mnufavcombo1.Items.Count > 0 Then
             y = 60
             For z = 0 To mnufavcombo1.Items.Count - 1

@@ -117,6 +117,8 @@ err_cancel:
         If flast = 0 Then Exit Sub
         form4fill(1)
         form4buttons()
+        ' form4clear turns re-ordering off while a new family is made; saved families may use it.
+        Form4.cmdreorder.Enabled = True
         Form4.Show()
     End Sub
 

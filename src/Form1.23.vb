@@ -386,6 +386,7 @@ tradc1:
 		btnchartclose.Visible = True
 		Button30.Visible = False
 		Button31.Visible = False
+		Command9.Visible = True
 		
 		Label2.Text = "Family tree for ... " & VB.RTrim(forenm(idsel)) & " " & VB.RTrim(surnm(idsel)) & ".  Click on a name or select from menu or toolbar"
 		Cursor.Current = System.Windows.Forms.Cursors.Default

@@ -115,7 +115,7 @@ Inherits System.Windows.Forms.Form
 		splitps = VB.Int((box0.Items.Count + 1) / 2)
 		' Rows holding options(27) between spaces are continuation rows, so the split moves past
 		' them and they stay in the same column as the row above.
-		Do While InStr(Compatibility.VB6.Support.GetItemString(box0, splitps), " " & options(27) & " ") > 0
+		Do While splitps < box0.Items.Count AndAlso InStr(Compatibility.VB6.Support.GetItemString(box0, splitps), " " & options(27) & " ") > 0
 			splitps = splitps + 1
 		Loop 
 		' If that pushes the split to the end, everything goes in the first column and the second

@@ -172,7 +172,7 @@ Partial Friend Class Form1
         End If
         If lstmatuncles.Items.Count > 0 Then
             For i = 1 To lstmatuncles.Items.Count
-
+                wgcolwidth(6) = max(wgcolwidth(6), dc.MeasureString(Mid(VB6.GetItemString(lstmatuncles, i - 1), InStr(VB6.GetItemString(lstmatuncles, i - 1), " ") + 1), namefont).Width, 1, 1, 1)
             Next i
         End If
         ' partners & their siblings

@@ -175,6 +175,8 @@ L0:
         ' Val stops at the space, so "123 Name" gives 123. An empty selection gives 0, and then no
         ' menu is shown.
         idsel = Val(mnufavcombo1.Text)
+        ' No list line is chosen, so the menu's commands act on idsel, not on a list selection.
+        listnumb = 0
 
         If idsel > 0 Then showindimenu()
     End Sub

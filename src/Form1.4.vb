@@ -260,6 +260,13 @@ Partial Friend Class Form1
         order(123) = 125
         order(125) = 126
         order(127) = 127
+        ' The designer holds elements 0 and 1 only; 2 to 32 are made once here, like element 1.
+        For i = ident.Count To 32
+            ident.SetIndex(New Label With {.AutoSize = True, .BackColor = ident(1).BackColor}, i)
+            hline.SetIndex(New Label With {.BackColor = hline(1).BackColor, .Size = hline(1).Size}, i)
+            vline.SetIndex(New Label With {.BackColor = vline(1).BackColor, .Size = vline(1).Size}, i)
+            Me.Picture1.Controls.AddRange(New Control() {ident(i), hline(i), vline(i)})
+        Next i
         ' Every label and line is hidden first, so slots without an ancestor stay blank.
         For i = 0 To 32
             Me.ident(i).Visible = False
@@ -320,6 +327,7 @@ Partial Friend Class Form1
                         'first line is therefore from 2*w/4 to 3*w/4 at y of 1*(H-1.2*th2)/128
                         tw3 = xcoord - w / 6
                         th3 = th2
+                        hline(order(i)).SetBounds(tw3, th3, tw2 - tw3, 1)
                         xcoord = tw
                         ycoord = th
                     End If
@@ -333,6 +341,7 @@ Partial Friend Class Form1
                 If order(i) < 32 Then
                     ' Only people numbered below 32, five generations, get a label and lines.
                     ident(order(i)).Visible = True
+                    ident(order(i)).Location = New Point(xcoord, ycoord)
                     hline(order(i)).Visible = True
                     vline(order(i)).Visible = True
                     'redraw in bold if marked, else normal
@@ -425,10 +434,16 @@ Partial Friend Class Form1
                         buff7 = ""
                     End If
                     ident(order(i)).Text = ident(order(i)).Text & " " & buff7
+                    If order(i) > 15 Then Me.Command17(order(i)).Location = New Point(ident(order(i)).Right, ycoord)
                     Me.Picture1.ForeColor = System.Drawing.ColorTranslator.FromOle(QBColor(0))
                     Me.Picture1.Font = VB6.FontChangeBold(Me.Picture1.Font, False)
                 End If
             End If
+        Next i
+        ' Each parent's vline runs from the start of its hline to the middle of its child's name.
+        For i = 2 To 31
+            j = ident(i \ 2).Top + 0.5 * str1.Height
+            vline(i).SetBounds(hline(i).Left, Math.Min(hline(i).Top, j), 1, Math.Abs(hline(i).Top - j))
         Next i
         'end for drawing on screen
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default

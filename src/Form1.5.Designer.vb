@@ -577,10 +577,10 @@ Partial Class Form1
         Me.Command9.Cursor = System.Windows.Forms.Cursors.Default
         Me.Command9.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Command9.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.Command9.Location = New System.Drawing.Point(715, 65)
+        Me.Command9.Location = New System.Drawing.Point(2, 81)
         Me.Command9.Name = "Command9"
         Me.Command9.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Command9.Size = New System.Drawing.Size(128, 25)
+        Me.Command9.Size = New System.Drawing.Size(109, 27)
         Me.Command9.TabIndex = 30
         Me.Command9.Text = "Save as Table"
         Me.ToolTip1.SetToolTip(Me.Command9, "Save chart as a text file (*.txt) on disk")

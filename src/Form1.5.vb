@@ -163,14 +163,14 @@ ErrorHandler:
                     If fams(zk, firstp) = fams(j, secondp) Then
                         message = Trim(forenm(firstp)) & " " & Trim(surnm(firstp)) & " and " & Trim(forenm(secondp)) & " " & Trim(surnm(secondp)) & " are/were married/partners."
                         ' When ms is 52 the search ends with a message. Otherwise the match is
-                        ' added to List1.
+                        ' added to List5.
                         If ms = 52 Then
                             MsgBox(message, MsgBoxStyle.Information, "Selections are/were married/partners")
                             ms = 0
                             Label2.Text = "Search completed - please click on a name or select from the menu or toolbar"
                             Cursor.Current = Cursors.Default
                         Else
-                            List1.Items.Add(nameitem & " - partner or spouse")
+                            List5.Items.Add(nameitem & " - partner or spouse")
                         End If
                         Exit Sub
                     End If
@@ -310,7 +310,9 @@ ErrorHandler:
             Form4.optmar(1).Checked = True
             Form4.Optdiv(0).Checked = True
 
-            Form4.ShowDialog()
+            ' Shown as the other family displays show it: under Mono, a Form4 shown before and then
+            ' hidden opens disabled as a modal dialog, and nothing can then be clicked.
+            Form4.Show()
             If tutor = 1 Then
                 Form16.Left = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Form4.Left) + VB6.PixelsToTwipsX(Form4.Width))
                 Form16.Width = VB6.TwipsToPixelsX(VB6.PixelsToTwipsX(Me.Width) - VB6.PixelsToTwipsX(Form16.Left))

@@ -120,7 +120,12 @@ nextsave2:
             ' 600 panel.
             bitmap1 = New Bitmap(Picture1.Width, Picture1.Height)
             Picture1.DrawToBitmap(bitmap1, New Rectangle(0, 0, Picture1.Width, Picture1.Height))
-            bitmap1.Save(CMDialog1Save.FileName) 'save a bitmap
+            ' Mono draws the panel without the names and lines on it, so each is drawn over it,
+            ' backmost first.
+            For r = Picture1.Controls.Count - 1 To 0 Step -1
+                If Picture1.Controls(r).Visible Then Picture1.Controls(r).DrawToBitmap(bitmap1, Picture1.Controls(r).Bounds)
+            Next r
+            bitmap1.Save(CMDialog1Save.FileName, Imaging.ImageFormat.Bmp) 'save a bitmap
             labeltop.Visible = False
             labelbottom.Visible = False
             Label1.Text = "Gedcom format file " & family & " now in memory"

@@ -83,13 +83,12 @@ Partial Friend Class Form1
         End If
 63:     If flag = vbNo Then GoTo 10
 86:     FileOpen(1, CMDialog1Save.FileName, OpenMode.Output)
-        ' The loop below starts rows and columns at 1, so row 0 and column 0 are never written.
-        ' All other cells are joined with tabs into one line.
+        ' All cells of the tree, from row 0 and column 0, are joined with tabs into one line.
         Cursor.Current = (Windows.Forms.Cursors.WaitCursor)
 90:     PrintLine(1, "Descendants chart for ... " & RTrim(forenm(idsel)) & " " & RTrim(surnm(idsel)))
 92:     txtstr1 = ""
-94:     For a = 1 To Grid3.RowCount - 1
-96:         For b = 1 To Grid3.ColumnCount - 1
+94:     For a = 0 To Grid3.RowCount - 1
+96:         For b = 0 To Grid3.ColumnCount - 1
 101:            txtstr1 = txtstr1 & Grid3(b, a).Value & Chr(9)
 103:        Next b
 106:    Next a

@@ -55,6 +55,7 @@ Partial Friend Class Form1
             history(idx, 1) = 0
             history(idx, 2) = 0
         Next idx
+        hpointer = 0 : btnhback.Enabled = False : btnhfwd.Enabled = False
         mnupafclosescreen_Click(mnupafclosescreen, New System.EventArgs())
         ' ms is 44 for an append and -44 for a reload of CMDialog1Open.FileName without showing a
         ' dialog; any other value means a normal load.
@@ -87,6 +88,8 @@ L550:
                 If Strings.Left(Label1.Text, 6) = "Gedcom" Then mnupafclosescreen_Click(mnupafclosescreen, New System.EventArgs())
                 Exit Sub
             End If
+            ' Mono's dialog gives "/" between folders, and the code below splits the name on "\".
+            CMDialog1Open.FileName = Replace(CMDialog1Open.FileName, "/", "\")
         End If
         Label2.Text = "Data is being loaded .... Please wait!"
 
@@ -139,8 +142,8 @@ L551:
             System.IO.Directory.SetCurrentDirectory(filedir)
         End If
         ' This is built before family loses its directories. The last three characters, the
-        ' extension, are replaced: "tree.ged" gives "tree.FTR".
-        savefile = Strings.Left(family, Len(family) - 3) & "FTR"
+        ' extension, are replaced: "tree.ged" gives "tree.ftr", the name the save writes.
+        savefile = Strings.Left(family, Len(family) - 3) & "ftr"
 
         While InStr(family, "\") > 0 'strip off directories
             family = Mid(family, InStr(family, "\") + 1)

@@ -41,37 +41,37 @@ Me.cmdtransferall = New System.Windows.Forms.Button
 Me.SuspendLayout()
 Me.Label1.Location = New System.Drawing.Point(10, 10)
 Me.Label1.Name = "Label1"
-Me.Label1.Size = New System.Drawing.Size(540, 30)
+Me.Label1.Size = New System.Drawing.Size(540, 80)
 Me.Label1.Text = ""
-Me.Label2.Location = New System.Drawing.Point(10, 49)
+Me.Label2.Location = New System.Drawing.Point(10, 99)
 Me.Label2.Name = "Label2"
 Me.Label2.Size = New System.Drawing.Size(120, 17)
 Me.Label2.Text = "Date"
-Me.Text1.Location = New System.Drawing.Point(135, 46)
+Me.Text1.Location = New System.Drawing.Point(135, 96)
 Me.Text1.Name = "Text1"
 Me.Text1.Size = New System.Drawing.Size(415, 20)
 Me.Text1.Text = ""
-Me.cmdok.Location = New System.Drawing.Point(130, 80)
+Me.cmdok.Location = New System.Drawing.Point(130, 130)
 Me.cmdok.Name = "cmdok"
 Me.cmdok.Size = New System.Drawing.Size(80, 26)
 Me.cmdok.Text = "Use Date"
 Me.cmdok.UseVisualStyleBackColor = True
-Me.cmdretry.Location = New System.Drawing.Point(215, 80)
+Me.cmdretry.Location = New System.Drawing.Point(215, 130)
 Me.cmdretry.Name = "cmdretry"
 Me.cmdretry.Size = New System.Drawing.Size(80, 26)
 Me.cmdretry.Text = "Check Again"
 Me.cmdretry.UseVisualStyleBackColor = True
-Me.cmdtransfer.Location = New System.Drawing.Point(300, 80)
+Me.cmdtransfer.Location = New System.Drawing.Point(300, 130)
 Me.cmdtransfer.Name = "cmdtransfer"
 Me.cmdtransfer.Size = New System.Drawing.Size(80, 26)
 Me.cmdtransfer.Text = "To Notes"
 Me.cmdtransfer.UseVisualStyleBackColor = True
-Me.cmdacceptall.Location = New System.Drawing.Point(385, 80)
+Me.cmdacceptall.Location = New System.Drawing.Point(385, 130)
 Me.cmdacceptall.Name = "cmdacceptall"
 Me.cmdacceptall.Size = New System.Drawing.Size(80, 26)
 Me.cmdacceptall.Text = "Accept All"
 Me.cmdacceptall.UseVisualStyleBackColor = True
-Me.cmdtransferall.Location = New System.Drawing.Point(470, 80)
+Me.cmdtransferall.Location = New System.Drawing.Point(470, 130)
 Me.cmdtransferall.Name = "cmdtransferall"
 Me.cmdtransferall.Size = New System.Drawing.Size(80, 26)
 Me.cmdtransferall.Text = "All to Notes"
@@ -85,14 +85,14 @@ Me.Controls.Add(Me.cmdtransfer)
 Me.Controls.Add(Me.cmdacceptall)
 Me.Controls.Add(Me.cmdtransferall)
 Me.AcceptButton = Me.cmdok
-Me.ClientSize = New System.Drawing.Size(560, 116)
+Me.ClientSize = New System.Drawing.Size(560, 166)
 Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
 Me.MaximizeBox = False
 Me.MinimizeBox = False
 Me.ShowInTaskbar = False
 Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
 Me.Name = "Form11"
-Me.Text = "Date not recognised"
+Me.Text = "Date Format"
 Me.ResumeLayout(False)
 Me.PerformLayout()
 

@@ -30,6 +30,7 @@ Partial Friend Class Form13
 
             'erase the data
             photoname(Index, idsel) = ""
+            savepafflag = 1
             Image1(Index).Image = Nothing
             txtcaption(Index).Text = "No Picture selected"
             cmdadd(Index).Text = "Add Photo"
@@ -70,6 +71,7 @@ Partial Friend Class Form13
         ' Le commandButton est renommé en Detach ( = supprimer le rattachement)
         cmdadd(Index).Text = "Detach Photo"
         cmdshow(Index).Enabled = True
+        savepafflag = 1
 
         'prompt to type in a caption
         txtcaption(Index).Text = "Type caption here"

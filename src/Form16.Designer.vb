@@ -25,20 +25,21 @@ Partial Class Form16
 Me.components = New System.ComponentModel.Container
 Me.Text1 = New System.Windows.Forms.TextBox
 Me.SuspendLayout()
+Me.Text1.Dock = System.Windows.Forms.DockStyle.Fill
 Me.Text1.Location = New System.Drawing.Point(0, 0)
 Me.Text1.Name = "Text1"
-Me.Text1.Size = New System.Drawing.Size(400, 500)
+Me.Text1.Size = New System.Drawing.Size(400, 550)
 Me.Text1.Text = ""
 Me.Text1.Multiline = True
 Me.Text1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
 Me.Text1.ReadOnly = True
 Me.Controls.Add(Me.Text1)
 Me.ClientSize = New System.Drawing.Size(400, 550)
-Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
 Me.MaximizeBox = False
 Me.MinimizeBox = False
 Me.ShowInTaskbar = False
-Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
 Me.Name = "Form16"
 Me.Text = "QuickTutor"
 Me.ResumeLayout(False)

@@ -253,7 +253,7 @@ Friend Class Form4
             task = "child from add parents"
         ElseIf task = "newfamily" Then
             task = "child from newfamily"
-        Else
+        ElseIf task <> "add sibling" Then
             task = "newchild"
         End If
 

@@ -20,7 +20,7 @@ Friend Class Form9
         form3moddisplay(ilast + 1)
         Form3mod.ShowDialog()
         ' ShowDialog blocks, so this dialog hides only after the entry form closes.
-        Me.Hide()
+        Me.Close()
         Form1.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Form1.BringToFront()
         If Form3exp.Visible = True Then
@@ -39,7 +39,7 @@ Friend Class Form9
         ' leading number there.
         idsel = Val(Mid(List1.Text, 35))
         idcreate = idsel
-        Me.Hide()
+        Me.Close()
         Form1.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Form1.BringToFront()
         If Form3exp.Visible = True Then
@@ -53,7 +53,7 @@ Friend Class Form9
     End Sub
 
     Private Sub Command2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command2.Click
-        Me.Hide()
+        Me.Close()
         ' -1 marks a cancelled choice, kept apart from 0 and from any selected id.
         idcreate = -1
         Form1.WindowState = System.Windows.Forms.FormWindowState.Maximized
@@ -136,11 +136,11 @@ Friend Class Form9
             ' ilast is advanced only after the slot is filled and listed, so it always points at
             ' the last complete person.
             ilast = ilast + 1
-            Me.Hide()
+            Me.Close()
         Else
             ' A non-left click returns with idcreate = 0, unlike Cancel, which uses -1.
             idcreate = 0
-            Me.Hide()
+            Me.Close()
             Form1.WindowState = System.Windows.Forms.FormWindowState.Maximized
             Form1.BringToFront()
             If Form3exp.Visible = True Then

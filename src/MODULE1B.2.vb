@@ -440,8 +440,9 @@ wrongfile:
         If Err.Number = 380 Then
             MsgBox(options(5) & " font, specified in your parameter file, is not available - your printer default font will be used instead", MsgBoxStyle.Information, "Missing printer font") : Resume Next
         End If
-        ' Error 482 is passed over and the next statement runs.
-        If Err.Number = 482 Then Resume Next
+        ' Error 482, a printer error, is passed over and the next statement runs. .NET raises it as
+        ' InvalidPrinterException, for example when no printer is installed.
+        If Err.Number = 482 Or TypeOf Err.GetException() Is System.Drawing.Printing.InvalidPrinterException Then Resume Next
         ' Any other error replaces every option with the defaults. The label text then leaves out
         ' the option parameters.
         MsgBox("An error was detected in your parameter file - Teltaro will use default settings", MsgBoxStyle.Information, "Parameter file error")

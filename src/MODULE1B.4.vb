@@ -170,12 +170,14 @@ saveitnow:
             PrintLine(1, "<P>")
 
             ' Each item is compared with the next one, so a surname is printed at the last row of
-            ' its run. This relies on List3 being in surname order and having an item at ilast.
-            For rcd = 1 To ilast - 1 'ilast is last surname index number
+            ' its run. This relies on List3 being in surname order; the last row is compared with
+            ' an empty one.
+            cnt = 1
+            For rcd = 0 To Form1.List3.Items.Count - 1
                 ' Surnames of one character or less after trimming are left out of the index, but
                 ' their rows still add to cnt.
                 If Len(Trim(surnm(Val(Mid(VB6.GetItemString(Form1.List3, rcd), 36))))) > 1 Then 'If surname blank, don't bother
-                    If surnm(Val(Mid(VB6.GetItemString(Form1.List3, rcd), 36))) <> surnm((Val(Mid(VB6.GetItemString(Form1.List3, rcd + 1), 36)))) Then 'only print non-repeating surnames
+                    If surnm(Val(Mid(VB6.GetItemString(Form1.List3, rcd), 36))) <> surnm((Val(Mid(If(rcd + 1 < Form1.List3.Items.Count, VB6.GetItemString(Form1.List3, rcd + 1), ""), 36)))) Then 'only print non-repeating surnames
                         If listtype = 1 Then
                             Print(1, "<A HREF=" & Chr(34) & "#" & Trim(surnm(Val(Mid(VB6.GetItemString(Form1.List3, rcd), 36)))))
                             PrintLine(1, Chr(34))

@@ -180,9 +180,9 @@ Partial Module MODULE1B
         Dim j As Short
 		
         For j = 0 To ilast - 1
-            ' Entries carry the person number from column 34 onward. Only the first of the first
+            ' Entries carry the person number from column 35 onward. Only the first of the first
             ' ilast entries that matches is rebuilt.
-            If Val(Mid(VB6.GetItemString(Form1.List3, j), 34)) = i Then
+            If Val(Mid(VB6.GetItemString(Form1.List3, j), 35)) = i Then
 
                 part1.Value = surfore(i)
                 ' The low two bits of param choose the marker. The Mid statement overwrites

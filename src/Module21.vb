@@ -1205,6 +1205,7 @@ L1:
 
             Next j
         End If
+        form3familybuttons()
         Form3exp.Command10.Enabled = True
 
         ' When task is "newchild2" the sex buttons are left as they are and are not set from zsex.

@@ -41,8 +41,13 @@ Namespace Microsoft.VisualBasic.Compatibility.VB6
             Return CStr(list.Items(index))
         End Function
 
+        ' The index just past the last item adds one: arrangecols fills emptied lists this way.
         Public Sub SetItemString(ByVal list As Object, ByVal index As Integer, ByVal text As String)
-            list.Items(index) = text
+            If index = list.Items.Count Then
+                list.Items.Add(text)
+            Else
+                list.Items(index) = text
+            End If
         End Sub
 
         Public Function FontChangeName(ByVal font As Font, ByVal name As String) As Font
