@@ -6,6 +6,8 @@ Friend Class Form12
 	
 	Private Sub cmdcancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdcancel.Click
 		
+		' Close, not Hide, ends this dialog (here and in Go To): under Mono a dialog ended by Hide
+		' leaves the main window disabled.
 		Me.Close()
 		
 	End Sub

@@ -258,14 +258,16 @@ Partial Friend Class Form1
         End If
 
     End Sub
-	Private Sub List5_SelectedIndexChanged(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles List5.SelectedIndexChanged
+	Private Sub List5_SelectedIndexChanged(ByVal eventSender As Object, ByVal eventArgs As System.EventArgs) Handles List5.SelectedIndexChanged, List6.SelectedIndexChanged
         On Error Resume Next
+        ' The address list (List6) selects its person the same way; it counts as list 1.
+        Dim lst As ListBox = eventSender
         Dim m As Short
         If mnupaf.Enabled = True Then
             If ms = 0 Then
                 If options(75) = 1 Then Exit Sub
-                If InStr(List5.Text, "[") > 0 Then
-                    m = Val(Mid(List5.Text, InStr(List5.Text, "[") + 1))
+                If InStr(lst.Text, "[") > 0 Then
+                    m = Val(Mid(lst.Text, InStr(lst.Text, "[") + 1))
                     Dim n As Short
                     Dim i As Short
                     If m > 0 And m <= ilast Then
@@ -285,7 +287,7 @@ Partial Friend Class Form1
                                 mnustripdesc.Enabled = False
                                 mnustriptrad.Enabled = False
                             End If
-                            listnumb = 6
+                            listnumb = IIf(lst Is List6, 1, 6)
                             mnustripblank3.Visible = True
                             ' Bit 2 of param flags highlighting and bit 1 flags hidden
                             ' descendants, and each menu text offers the opposite of the current
@@ -301,8 +303,8 @@ Partial Friend Class Form1
                             Else
                                 mnustriphide.Text = "Hide individual's descendants"
                             End If
-                            selectindex = List5.SelectedIndex
-                            selecttext = List5.Text
+                            selectindex = lst.SelectedIndex
+                            selecttext = lst.Text
                             If photoname(0, idsel) = "" And photoname(1, idsel) = "" And photoname(2, idsel) = "" Then
                                 mnustrippic.Enabled = False
                             Else
@@ -346,8 +348,8 @@ Partial Friend Class Form1
                 Exit Sub
             End If
 
-            If InStr(List5.Text, "[") > 0 Then
-                m = Val(Mid(List5.Text, InStr(List5.Text, "[") + 1))
+            If InStr(lst.Text, "[") > 0 Then
+                m = Val(Mid(lst.Text, InStr(lst.Text, "[") + 1))
                 If m > 0 And m <= ilast Then
                     idsel = m
                 End If

@@ -39,6 +39,8 @@ Friend Class Form9
         ' leading number there.
         idsel = Val(Mid(List1.Text, 35))
         idcreate = idsel
+        ' Close, not Hide, ends this dialog: under Mono a dialog ended by Hide leaves the other
+        ' windows disabled. The same holds for the other buttons.
         Me.Close()
         Form1.WindowState = System.Windows.Forms.FormWindowState.Maximized
         Form1.BringToFront()

@@ -400,7 +400,7 @@ errhand:
 		
 		On Error Resume Next
 		
-		Me.Hide()
+		Me.Close()
 		
 	End Sub
 	

@@ -28,7 +28,7 @@ Partial Friend Class formsetup
         If options(5) <> Label13.Text Then
             If Form1.List1.Visible And Form1.List1.Items.Count > 0 Or Form1.Picture1.Visible Or Form1.Grid3.Visible Then Form1.Command13.Visible = True
         End If
-        Me.Hide()
+        Me.Close()
         Cursor.Current = Cursors.Default
         Form1.Label2.Text = "Please click on a name or choose from the menu or toolbar"
 
@@ -221,8 +221,8 @@ Partial Friend Class formsetup
         Cursor.Current = Cursors.Default
         ' The form is hidden before Command13 is considered, so the main window is in front
         ' when the button appears.
-        Me.Hide()
-        Me.Hide()
+        Me.Close()
+        Me.Close()
         If Form1.Picture1.Visible And (ascdisplay And 1) = 1 Then Form1.Command13.Visible = True
         If Form1.Grid3.Visible And (traddisplay And 1) = 1 Then Form1.Command13.Visible = True
         If Form1.List1.Visible = True And Form1.List1.Items.Count > 0 And (descdisplay And 1) = 1 Then Form1.Command13.Visible = True

@@ -115,13 +115,13 @@ Public Class ExistingJobs2Tests
         Pick(f1, "Smith John")
         Dim fs As formsetup = Fenvifen.My.Forms.formsetup
         task = "options"
-        fs.Show()
+        fs = Fenvifen.My.Forms.formsetup : fs.Show()
         fs.Check1.Checked = True
         Click(fs.cmdcancel)
         Assert.Equal(0, CInt(options(13)))
         Assert.False(f1.Command13.Visible)
 
-        fs.Show()
+        fs = Fenvifen.My.Forms.formsetup : fs.Show()
         fs.Check1.Checked = True
         Click(fs.cmdok)
         Assert.Equal(1, CInt(options(13)))
@@ -141,7 +141,7 @@ Public Class ExistingJobs2Tests
         Dim f1 As Form1 = Shown(RelTree)
         Dim fs As formsetup = Fenvifen.My.Forms.formsetup
         task = "foreign"
-        fs.Show()
+        fs = Fenvifen.My.Forms.formsetup : fs.Show()
         ' A font other than the current one that the screen can show (else the form warns).
         Dim font As String = ""
         For Each name As String In fs.List1.Items
@@ -161,7 +161,7 @@ Public Class ExistingJobs2Tests
         Assert.Equal(font, Fenvifen.My.Forms.Form3mod.Text14.Font.Name)
 
         ' Omit takes the extra name box away again.
-        fs.Show()
+        fs = Fenvifen.My.Forms.formsetup : fs.Show()
         fs.Option1f.Checked = True
         Click(fs.cmdok)
         Assert.Equal(0, CInt(options(41)))
