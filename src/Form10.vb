@@ -15,21 +15,21 @@ Friend Class Form10
 	End Sub
 	
 	Public Sub cmdok_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdok.Click
-		' As Form4 does when adoptive parents are added, a birth link to this family becomes the
-		' adoption link. As when a child is detached, a child no longer adopted here keeps this
-		' family as its birth family if it has no other.
+		' fama marks the family that adopted the child. famc stays on the family that lists the
+		' child, as a loaded file has it (fama = famc), so the ancestry chart still finds the
+		' parents and shows "(a)". As when Form4 detaches a child, one no longer adopted here
+		' keeps this family as its famc if it has no other.
 		If Option1.Checked Then
-			If famc(idsel) = idfam Then famc(idsel) = 0
 			fama(idsel) = idfam
 		ElseIf fama(idsel) = idfam Then
 			fama(idsel) = 0
 			If famc(idsel) = 0 Then famc(idsel) = idfam
 		End If
 		savepafflag = 1
-		Me.Hide()
+		Me.Close()
 	End Sub
 	
 	Private Sub cmdcancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdcancel.Click
-		Me.Hide()
+		Me.Close()
 	End Sub
 End Class

@@ -19,10 +19,10 @@ Friend Class Form17
 		' Form13 opens its file dialog in picdir when a photo is added.
 		picdir = newpath
 		savepafflag = 1
-		Me.Hide()
+		Me.Close()
 	End Sub
 	
 	Private Sub cmdcancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdcancel.Click
-		Me.Hide()
+		Me.Close()
 	End Sub
 End Class

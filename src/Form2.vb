@@ -16,10 +16,12 @@ Friend Class Form2
 		' The user highlights a character by dragging across it. Trim drops the spaces that
 		' separate the characters if the highlight takes one in.
 		c = Trim(Text1.SelectedText)
-		Me.Hide()
+		' actform 4: Form4 asked, so its Repeat Last Selection can now insert c again.
+		If actform = 4 Then Form4.mnuspeccharrep.Enabled = True
+		Me.Close()
 	End Sub
 	
 	Private Sub cmdcancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdcancel.Click
-		Me.Hide()
+		Me.Close()
 	End Sub
 End Class

@@ -23,10 +23,10 @@ Friend Class Form6
 		options(76) = CShort(Check4.CheckState)
 		options(77) = CShort(Check5.CheckState)
 		options(78) = CShort(Check6.CheckState)
-		Me.Hide()
+		Me.Close()
 	End Sub
 	
 	Private Sub cmdcancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdcancel.Click
-		Me.Hide()
+		Me.Close()
 	End Sub
 End Class

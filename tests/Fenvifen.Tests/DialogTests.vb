@@ -64,7 +64,7 @@ Public Class DialogTests
         f10.Option1.Checked = True
         f10.cmdok_Click(f10.cmdok, EventArgs.Empty)
         Assert.Equal(2, CInt(fama(5)))
-        Assert.Equal(0, CInt(famc(5)))
+        Assert.Equal(2, CInt(famc(5)))
         form4fill(2)
         Assert.Contains("Paul Smith [a]", Items(Fenvifen.My.Forms.Form4.childlist))
         Assert.Contains("1 ADOP Yes" & vbCrLf & "2 FAMC @F2@", QuietSave(f1, file))
@@ -76,12 +76,14 @@ Public Class DialogTests
         Dim f4 As Form4 = Fenvifen.My.Forms.Form4
         form4fill(1)
         f4.Show()
-        ' The user highlights "é" in Form2 and clicks Insert Special Character.
+        ' View Characters sets actform; the user highlights "é" and clicks Insert Special Character.
+        actform = 4
         Dim f2 As Form2 = Fenvifen.My.Forms.Form2
         f2.Text1.SelectionStart = f2.Text1.Text.IndexOf("é")
         f2.Text1.SelectionLength = 1
         f2.cmdok_Click(f2.cmdok, EventArgs.Empty)
         Assert.Equal("é", c)
+        Assert.True(f4.mnuspeccharrep.Enabled)
         ' Repeat Last Selection puts it at the cursor, as View Characters does after Form2.
         f4.marplacetxt.Text = "Rene"
         f4.ActiveControl = f4.marplacetxt
