@@ -24,31 +24,6 @@ Public Class ChartTests
         System.Windows.Forms.Application.DoEvents()
     End Sub
 
-    Private Function Answering(ByVal click As Action) As String
-        Dim seen As String = ""
-        Dim tm As New Timer With {.Interval = 200}
-        AddHandler tm.Tick, Sub()
-                                For Each f As Form In Application.OpenForms
-                                    If f.Modal Then
-                                        seen &= f.Text & ";"
-                                        Dim ok As Button = Nothing
-                                        For Each c As Control In f.Controls
-                                            If TypeOf c Is Button AndAlso c.Visible AndAlso (c.Text = "Save" OrElse c.Text = "OK") Then ok = c
-                                        Next
-                                        If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
-                                        Exit For
-                                    End If
-                                Next
-                            End Sub
-        tm.Start()
-        Try
-            click()
-        Finally
-            tm.Stop()
-        End Try
-        Return seen
-    End Function
-
     Private Function Saved(ByVal name As String) As String
         Return File.ReadAllText(Path.Combine(filedir, name))
     End Function

@@ -46,4 +46,32 @@ Module TestHelpers
         Return all
     End Function
 
+    ' Runs click while a timer answers each window the program opens as a user accepting what is
+    ' offered: Save in a file dialog, OK or Yes in a title box or message, else closing it. Returns
+    ' the windows' titles.
+    Function Answering(ByVal click As Action) As String
+        Dim seen As String = ""
+        Dim tm As New Timer With {.Interval = 200}
+        AddHandler tm.Tick, Sub()
+                                For Each f As Form In Application.OpenForms
+                                    If f.Modal Then
+                                        seen &= f.Text & ";"
+                                        Dim ok As Button = Nothing
+                                        For Each c As Control In f.Controls
+                                            If TypeOf c Is Button AndAlso c.Visible AndAlso (c.Text = "Save" OrElse c.Text = "OK" OrElse c.Text = "Yes") Then ok = c
+                                        Next
+                                        If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
+                                        Exit For
+                                    End If
+                                Next
+                            End Sub
+        tm.Start()
+        Try
+            click()
+        Finally
+            tm.Stop()
+        End Try
+        Return seen
+    End Function
+
 End Module
