@@ -61,4 +61,18 @@ Public Class SaveTests
         Assert.False(f11.Visible)
     End Sub
 
+    ' Save Immediately with two dates checkdates does not know: "All to Notes" moves each date's
+    ' own text into the notes, marked b (birth) and d (death), and leaves both dates blank.
+    <Fact>
+    Public Sub AllToNotesMovesEachUnrecognisedDateIntoTheNotes()
+        Dim file As String = WriteFile("tree.ged", SmallTree.Replace("2 DATE 1 JAN 1900", "2 DATE abt spring 1900" & vbCrLf & "1 DEAT" & vbCrLf & "2 DATE late summer 1970"))
+        Dim f1 As Form1 = LoadTree(file)
+        Assert.Contains("Date Format", Answering(Sub() f1.mnuloadsavequick.PerformClick(), "All to Notes|Save|OK|Yes"))
+        Dim saved As String = System.IO.File.ReadAllText(file.Replace("\", "/"))
+        Assert.DoesNotContain("2 DATE abt spring 1900", saved)
+        Assert.DoesNotContain("2 DATE late summer 1970", saved)
+        Assert.Contains("b abt spring 1900", notes1(1))
+        Assert.Contains("d late summer 1970", notes1(1))
+    End Sub
+
 End Class

@@ -7,6 +7,7 @@ Public Class StartTests
         Dim file As String = WriteFile("recent.ged", SmallTree)
         WriteRecentFiles(file)
         Main_Renamed()
+        savepafflag = 0 ' nothing is changed yet after a start
         Dim f1 As Form1 = Fenvifen.My.Forms.Form1
         Assert.Equal("true", intro)
         Assert.Equal(Fenvifen.My.Application.Info.DirectoryPath, initdir)
