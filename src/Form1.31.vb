@@ -412,18 +412,20 @@ L0:
 
     End Sub
 
+    ' A toolbar button's Click is a left click; under Mono it carries no mouse details, so the
+    ' image handlers below are given one.
     Private Sub Button1_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnopen.Click
-        Image3_MouseUp(Me, CType(eventArgs, System.Windows.Forms.MouseEventArgs))
+        Image3_MouseUp(Me, New System.Windows.Forms.MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
     End Sub
 
     Private Sub Button2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button2.Click
-        Image4_MouseUp(Me, CType(eventArgs, System.Windows.Forms.MouseEventArgs))
+        Image4_MouseUp(Me, New System.Windows.Forms.MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
     End Sub
 
     Private Sub btnnew_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnnew.Click
-        Image2_MouseUp(Me, CType(eventArgs, System.Windows.Forms.MouseEventArgs))
+        Image2_MouseUp(Me, New System.Windows.Forms.MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
     End Sub
 
@@ -442,7 +444,7 @@ L0:
     End Sub
 
     Private Sub Button10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button10.Click
-        Image24_MouseUp(Me, CType(eventArgs, System.Windows.Forms.MouseEventArgs))
+        Image24_MouseUp(Me, New System.Windows.Forms.MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
     End Sub
 
@@ -678,7 +680,7 @@ L0:
     End Sub
 
     Private Sub Button26_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Button26.Click
-        Image7_MouseUp(Me, CType(eventArgs, System.Windows.Forms.MouseEventArgs))
+        Image7_MouseUp(Me, New System.Windows.Forms.MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
     End Sub
 
@@ -793,7 +795,7 @@ L0:
             ContextMenuStrip2.Show(Me, PointToClient(Cursor.Position))
 
         Else
-            Image3_MouseUp(Me, CType(eventArgs, System.Windows.Forms.MouseEventArgs))
+            Image3_MouseUp(Me, New System.Windows.Forms.MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
 
         End If
 
