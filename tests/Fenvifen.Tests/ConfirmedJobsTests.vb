@@ -56,4 +56,11 @@ Public Class ConfirmedJobsTests
         Assert.Contains("<A HREF=""#topsurname"">", page)
     End Sub
 
+    ' The toolbar's Open button brings the open dialog, as File > Open does.
+    <Fact>
+    Public Sub ToolbarOpenButtonOpensTheFileDialog()
+        Dim f1 As Form1 = Open()
+        Assert.Contains("Open", Answering(Sub() f1.btnopen.PerformClick()))
+    End Sub
+
 End Class
