@@ -39,11 +39,7 @@ Friend Class Form3exp
 		Dim mname As String
 		On Error Resume Next
 		i = Val(Label2.Text)
-		forenm(i) = Text1.Text : surnm(i) = Text2.Text : birthd(i) = Text3.Text : fbplac(i) = Text4.Text : deathd(i) = Text5.Text
-		fdplac(i) = Text6.Text : notes1(i) = Text7.Text : alias1(i) = Text8.Text : notes2(i) = Text9.Text : occu(i) = Text10.Text
-		addr(i) = Text11.Text : fburp(i) = Text12.Text : phon(i) = Text13.Text : hname(i) = Text14.Text
-		fbsour(i) = Text15.Text : fdsour(i) = Text16.Text : email(i) = Text17.Text
-		If Option1.Checked Then zsex(i) = "M" Else zsex(i) = "F"
+		Form3mod.storefields(Me, i)
 		' The id-order row is made as idlist2 makes it, tags included.
 		For k = 0 To Form1.List2.Items.Count - 1
 			If Val(Form1.List2.Items.Item(k).ToString) = i Then

@@ -23,11 +23,7 @@ Friend Class Form3mod
 		End If
 		i = Val(Label2.Text)
 		If i >= UBound(famc) Then enlargefamc()
-		forenm(i) = Text1.Text : surnm(i) = Text2.Text : birthd(i) = Text3.Text : fbplac(i) = Text4.Text : deathd(i) = Text5.Text
-		fdplac(i) = Text6.Text : notes1(i) = Text7.Text : alias1(i) = Text8.Text : notes2(i) = Text9.Text : occu(i) = Text10.Text
-		addr(i) = Text11.Text : fburp(i) = Text12.Text : phon(i) = Text13.Text : hname(i) = Text14.Text
-		fbsour(i) = Text15.Text : fdsour(i) = Text16.Text : email(i) = Text17.Text
-		If Option1.Checked Then zsex(i) = "M" Else zsex(i) = "F"
+		storefields(Me, i)
 		If i > ilast Then ilast = i
 		Call list23update(i)
 		newrepeats(Text2.Text, Text11.Text, Text13.Text, Text12.Text, Text6.Text, Text4.Text)
@@ -37,6 +33,17 @@ Friend Class Form3mod
 		' The next blank form comes through the menu command itself, so its introductory-version
 		' limit still applies.
 		If task = "newperson" Then Form1.mnupafadd_Click(Form1.mnupafadd, New System.EventArgs())
+	End Sub
+	
+	''' <summary>
+	''' Stores a person form's fields into person i: the field map that Form3mod and Form3exp share.
+	''' </summary>
+	Public Shared Sub storefields(ByVal frm As Object, ByVal i As Short)
+		forenm(i) = frm.Text1.Text : surnm(i) = frm.Text2.Text : birthd(i) = frm.Text3.Text : fbplac(i) = frm.Text4.Text : deathd(i) = frm.Text5.Text
+		fdplac(i) = frm.Text6.Text : notes1(i) = frm.Text7.Text : alias1(i) = frm.Text8.Text : notes2(i) = frm.Text9.Text : occu(i) = frm.Text10.Text
+		addr(i) = frm.Text11.Text : fburp(i) = frm.Text12.Text : phon(i) = frm.Text13.Text : hname(i) = frm.Text14.Text
+		fbsour(i) = frm.Text15.Text : fdsour(i) = frm.Text16.Text : email(i) = frm.Text17.Text
+		If frm.Option1.Checked Then zsex(i) = "M" Else zsex(i) = "F"
 	End Sub
 	
 	''' <summary>
