@@ -314,6 +314,8 @@ Partial Friend Class Form1
 				
 				' If the result is OK then print the document.
 				If (printresult = DialogResult.OK) Then
+					' A printing controller of its own: under Mono a preview leaves its controller here.
+					PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()
 					PrintDocument1.Print()
 				End If
 				
@@ -436,6 +438,7 @@ Partial Friend Class Form1
 			
 			' If the result is OK then print the document.
 			If (result = DialogResult.OK) Then
+				PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()
 				PrintDocument1.Print()
 			End If
 			

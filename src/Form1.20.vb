@@ -723,8 +723,8 @@ Savepaf6:
         Label2.Text = "Saving of Gedcom file complete ... please select from the menu or toolbar"
         Cursor.Current = System.Windows.Forms.Cursors.Default
         If ms <> 31 And ms <> 32 Then savepafflag = 0
-        ' Mode -30 keeps its value here, while the other export modes return to 0.
-        If ms = 31 Or ms = 32 Or ms = -1 Or ms = -2 Then ms = 0
+        ' The export modes, -30 among them, return to 0 here.
+        If ms = 31 Or ms = 32 Or ms = -1 Or ms = -2 Or ms = -30 Then ms = 0
         Exit Sub
 
 SaveErr16:

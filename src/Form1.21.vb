@@ -28,11 +28,7 @@ Partial Friend Class Form1
 		
 		' intro is compared as the text "true". With ilast at 40 the add still goes ahead; from 41
 		' on it is refused and the about box is shown instead.
-		If intro = "true" And ilast > 40 Then
-			MsgBox("You have reached the file size limit for the introductory version;  if you wish to enter more individuals you must register your copy", MsgBoxStyle.Information, "Introductory Version")
-			mnuhelpabout_Click(mnuhelpabout, New System.EventArgs())
-			Exit Sub
-		End If
+		If introlimit() Then Exit Sub
 		
 		' Only when neither name list is showing is one picked by validlist. A list that is
 		' already visible is left alone.

@@ -464,7 +464,8 @@ L1:
                         ea = "oc"
                     Case "1 AD", "1 ad"
                         ea = "ad"
-                        addr(n) = Mid(s, 8)
+                        ' Only an ADDR line is the address; an ADOP line leaves it as it is.
+                        If UCase(Mid(s, 3, 4)) = "ADDR" Then addr(n) = Mid(s, 8)
                         While Strings.Right(addr(n), 1) = " " And Len(addr(n)) > 1
                             addr(n) = Strings.Left(addr(n), Len(addr(n)) - 1)
                         End While

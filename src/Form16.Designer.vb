@@ -39,6 +39,7 @@ Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Sizable
 Me.MaximizeBox = False
 Me.MinimizeBox = False
 Me.ShowInTaskbar = False
+Me.TopMost = True
 Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
 Me.Name = "Form16"
 Me.Text = "QuickTutor"

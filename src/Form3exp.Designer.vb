@@ -96,6 +96,7 @@ Partial Class Form3exp
 	Public WithEvents Command3 As System.Windows.Forms.Button
 	Public WithEvents Command6 As System.Windows.Forms.Button
 	Public WithEvents Command10 As System.Windows.Forms.Button
+	Public WithEvents cmdphotos As System.Windows.Forms.Button
 	Public WithEvents Frame1 As System.Windows.Forms.GroupBox
 	Public WithEvents _Optmar_0 As System.Windows.Forms.RadioButton
 	Public WithEvents _Optmar_1 As System.Windows.Forms.RadioButton
@@ -212,6 +213,7 @@ Me.cmdspouse = New System.Windows.Forms.Button
 Me.Command3 = New System.Windows.Forms.Button
 Me.Command6 = New System.Windows.Forms.Button
 Me.Command10 = New System.Windows.Forms.Button
+Me.cmdphotos = New System.Windows.Forms.Button
 Me.Frame1 = New System.Windows.Forms.GroupBox
 Me._Optmar_0 = New System.Windows.Forms.RadioButton
 Me._Optmar_1 = New System.Windows.Forms.RadioButton
@@ -592,6 +594,11 @@ Me.Command10.Name = "Command10"
 Me.Command10.Size = New System.Drawing.Size(100, 26)
 Me.Command10.Text = "Add New Partner"
 Me.Command10.UseVisualStyleBackColor = True
+Me.cmdphotos.Location = New System.Drawing.Point(420, 380)
+Me.cmdphotos.Name = "cmdphotos"
+Me.cmdphotos.Size = New System.Drawing.Size(100, 26)
+Me.cmdphotos.Text = "Photos"
+Me.cmdphotos.UseVisualStyleBackColor = True
 Me.Frame1.Location = New System.Drawing.Point(835, 104)
 Me.Frame1.Name = "Frame1"
 Me.Frame1.Size = New System.Drawing.Size(255, 92)
@@ -796,6 +803,7 @@ Me.Controls.Add(Me.cmdspouse)
 Me.Controls.Add(Me.Command3)
 Me.Controls.Add(Me.Command6)
 Me.Controls.Add(Me.Command10)
+Me.Controls.Add(Me.cmdphotos)
 Me.Controls.Add(Me.Frame1)
 Me.Frame1.Controls.Add(Me._Optmar_0)
 Me.Frame1.Controls.Add(Me._Optmar_1)

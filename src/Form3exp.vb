@@ -139,6 +139,7 @@ Friend Class Form3exp
 	''' </summary>
 	Private Sub Command10_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Command10.Click
 		On Error Resume Next
+		If introlimit() Then Exit Sub
 		If Option1.Checked Then
 			task = "femalespouse"
 			newspouse("F", 1, 2)
@@ -149,6 +150,12 @@ Friend Class Form3exp
 		task = ""
 		Call list23update(idcreate)
 		savepafflag = 1
+	End Sub
+	
+	' Photos: the person menu's Show photos for the shown person, so a first photo can be added.
+	Private Sub cmdphotos_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdphotos.Click
+		idsel = Val(Label2.Text)
+		Form1.mnustrippic_Click(Form1.mnustrippic, New System.EventArgs())
 	End Sub
 	
 	' Change Partner, or a double click on the partner: the partner sits in slot 2 of the family

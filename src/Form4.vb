@@ -130,6 +130,7 @@ Friend Class Form4
                                         f(2 + ch(fams(fam, (Val(Label9.Text)))), fams(fam, (Val(Label9.Text)))) = Val(childlist.Items.Item(0).ToString)
                                     End If
                                     NumericUpDown1.Enabled = True
+                                    task = ""
                                     Me.Hide()
                                     Exit Sub
                                     'now check if currently adding parents - if so no problem as no children yet added
@@ -166,6 +167,7 @@ Friend Class Form4
                                         Next p
                                     End If
                                     NumericUpDown1.Enabled = True
+                                    task = ""
                                     Me.Hide()
                                     Exit Sub
                                 End If

@@ -9,6 +9,7 @@ Friend Class Form9
 
     Private Sub cmdenterind_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdenterind.Click
         On Error Resume Next
+        If introlimit() Then Command2_Click(Command2, eventArgs) : Exit Sub
         ' The task gets its "2" form before the entry form opens. Other task values are left
         ' unchanged.
         If task = "newchild" Then task = "newchild2"
@@ -121,6 +122,7 @@ Friend Class Form9
         Dim Button As Short = e.Button \ &H100000
         On Error Resume Next
         If Button = VB6.MouseButtonConstants.LeftButton Then
+            If introlimit() Then Command2_Click(Command2, e) : Exit Sub
             ' The placeholder takes the next free index, and storage is grown before any field is
             ' written to that slot.
             idsel = ilast + 1

@@ -210,6 +210,10 @@ errwrite:
 		' Updates List 3 with birth date
 		
 		Dim mname As String
+		' ms is kept aside as -1 while the lists change, so their handlers don't act on the
+		' selection change.
+		Dim keepms As Short = ms
+		ms = -1
 		mname = CStr(i) & " " & foresur(i)
 		Form1.List2.Items.Add(mname)
 		' The parts are fixed-length strings, so each value is padded or cut to its width, which
@@ -230,6 +234,7 @@ errwrite:
 		
 		'Update List 4 - root nodes
 		list4update()
+		ms = keepms
 		
 	End Sub
 	
@@ -373,6 +378,15 @@ errwrite:
 		form4display((Val(Form4.famlbl.Text)))
 		
 	End Sub
+	' The introductory version's size limit, for every path that enters a person: from 41 people on
+	' the entry is refused with the message and the about box, and True is returned.
+	Public Function introlimit() As Boolean
+		If intro = "true" And ilast > 40 Then
+			MsgBox("You have reached the file size limit for the introductory version;  if you wish to enter more individuals you must register your copy", MsgBoxStyle.Information, "Introductory Version")
+			Form1.mnuhelpabout_Click(Form1.mnuhelpabout, New System.EventArgs())
+			introlimit = True
+		End If
+	End Function
 	Public Sub newspouse(ByRef sexcode As String, ByRef subjpos As Short, ByRef spousepos As Short)
 		
 		' If sexcode="M" add new male individual with zsex(idsel)="M"

@@ -178,6 +178,9 @@ Partial Module MODULE1B
 		
 		Dim a As String
         Dim j As Short
+        ' As in list23update, ms is -1 while List3 changes.
+        Dim keepms As Short = ms
+        ms = -1
 		
         For j = 0 To ilast - 1
             ' Entries carry the person number from column 35 onward. Only the first of the first
@@ -216,6 +219,7 @@ Partial Module MODULE1B
                 Exit For
             End If
         Next j
+        ms = keepms
 		
 	End Sub
 	

@@ -144,6 +144,65 @@ Public Class DetailsFormTests
         Assert.Equal(2, CInt(famc(5)))
         Assert.Equal("1 John Smith", d.adopfatherlbl.Text)
         Assert.Contains("1 CHIL @I5@", QuietSave(f1, file).Split({"0 @F1@ FAM"}, StringSplitOptions.None)(1))
+        ' The task is over: the next family form offers Add Child.
+        form4fill(2)
+        Invoke(f4, "Form4_Activated", f4)
+        f4.Hide()
+        Assert.True(f4.cmdadd.Enabled)
+    End Sub
+
+    ' OK stores the person shown from the list (ms = 23) and closes; no details form opens again.
+    <Fact>
+    Public Sub OkClosesTheFormAndNoneReopens()
+        Dim f1 As Form1 = LoadTree(WriteFile("tree.ged", SmallTree))
+        f1.mnupafdetails.PerformClick()
+        f1.List3.SelectedIndex = f1.List3.FindString("Smith Peter")
+        Dim d As Form3exp = Fenvifen.My.Forms.Form3exp
+        Assert.Equal("3", d.Label2.Text)
+        d.cmdok_Click(d.cmdok, EventArgs.Empty)
+        For Each open As Form In Application.OpenForms
+            Assert.False(TypeOf open Is Form3exp AndAlso open.Visible)
+        Next
+        ms = 0
+    End Sub
+
+    ' The introductory version's limit holds on Add New Partner: past 40 people nobody is added.
+    <Fact>
+    Public Sub AddNewPartnerIsRefusedPastTheIntroductoryLimit()
+        Dim more As String = ""
+        For i As Integer = 6 To 41
+            more &= "0 @I" & i & "@ INDI" & vbCrLf & "1 NAME Extra" & i & " /Green/" & vbCrLf & "1 SEX F" & vbCrLf
+        Next
+        Dim f1 As Form1 = LoadTree(WriteFile("tree.ged", SmallTree.Replace("0 @F1@ FAM", more & "0 @F1@ FAM")))
+        Dim d As Form3exp = Details(f1, 5)
+        Dim titles As String = Answering(Sub() d.Command10.PerformClick())
+        Assert.Contains("Introductory Version", titles)
+        Assert.Equal(41, CInt(ilast))
+        Assert.Equal(0, d.List1.Items.Count)
+        Assert.Equal(0, CInt(savepafflag))
+    End Sub
+
+    ' Photos opens the photo form for the shown person; a first photo added there is saved.
+    <Fact>
+    Public Sub PhotosGivesAFirstPhotoThatSaveAsWrites()
+        Dim file As String = WriteFile("tree.ged", SmallTree)
+        Dim photo As String = file.Replace("\", "/").Replace("tree.ged", "peter.jpg")
+        Using bmp As New System.Drawing.Bitmap(40, 30)
+            bmp.Save(photo, System.Drawing.Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim f1 As Form1 = LoadTree(file)
+        Dim d As Form3exp = Details(f1, 3)
+        Assert.Contains("Photo Information for Individual No. 3 Peter Smith", Answering(Sub() d.cmdphotos.PerformClick()))
+        ' Add Photo on the form it opened, with the file the dialog is given.
+        Dim f13 As Form13 = Fenvifen.My.Forms.Form13
+        f13.Show()
+        f13.comdialpicOpen.FileName = photo
+        Answering(Sub() f13.cmdadd(0).PerformClick(), "Open")
+        Assert.NotNull(f13.Image1(0).Image)
+        f13.Button1.PerformClick()
+        Dim ged As String = QuietSave(f1, file)
+        Assert.Contains("1 OBJE", ged)
+        Assert.Contains("2 FILE " & photo, ged)
     End Sub
 
     <Fact>

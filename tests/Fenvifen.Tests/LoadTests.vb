@@ -12,4 +12,13 @@ Public Class LoadTests
         Assert.Equal(5, CInt(ilast))
     End Sub
 
+    ' An adoption as the save writes it (1 ADOP Yes / 2 FAMC) is no address; an ADDR line is.
+    <Fact>
+    Public Sub AdoptionLinesLeaveTheAddressAndAddrFillsIt()
+        LoadTree(WriteFile("tree.ged", SmallTree.Replace("1 FAMC @F2@", "1 FAMC @F2@" & vbCrLf & "2 PEDI Adopted" & vbCrLf & "1 ADOP Yes" & vbCrLf & "2 FAMC @F2@").Replace("1 NAME Ann /Jones/", "1 NAME Ann /Jones/" & vbCrLf & "1 ADDR 4 Mill Lane")))
+        Assert.Equal("", Trim(addr(5)))
+        Assert.Equal(2, CInt(fama(5)))
+        Assert.Equal("4 Mill Lane", addr(4))
+    End Sub
+
 End Class

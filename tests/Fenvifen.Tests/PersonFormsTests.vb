@@ -82,6 +82,20 @@ Public Class PersonFormsTests
         Assert.Equal(2, CInt(famc(6)))
     End Sub
 
+    ' Form9's "Name is Unknown" (left click) with a name selected in the main list hands back the
+    ' new "?" person, not the selected one.
+    <Fact>
+    Public Sub NameUnknownHandsBackTheNewPersonWhileANameIsSelected()
+        Dim f1 As Form1 = LoadTree(WriteFile("tree.ged", SmallTree))
+        f1.List3.SelectedIndex = f1.List3.FindString("Smith Paul")
+        Dim f9 As Form9 = Fenvifen.My.Forms.Form9
+        f9.Show()
+        GetType(Form9).GetMethod("Command3_MouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f9, {f9.Command3, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Assert.Equal(6, CInt(idcreate))
+        Assert.Equal("?", forenm(6))
+        Assert.Equal(6, CInt(ilast))
+    End Sub
+
     <Fact>
     Public Sub CancelAddsNobody()
         Dim f1 As Form1 = LoadTree(WriteFile("tree.ged", SmallTree))

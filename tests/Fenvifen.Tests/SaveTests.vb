@@ -20,6 +20,20 @@ Public Class SaveTests
         Assert.Contains("0 @F2@ FAM" & vbCrLf & "1 HUSB @I3@" & vbCrLf & "1 WIFE @I4@" & vbCrLf & "1 CHIL @I5@" & vbCrLf, saved)
     End Sub
 
+    ' A 'hiding living' export is not the current mode: the Save As after it writes names in full.
+    <Fact>
+    Public Sub SaveAsAfterAHidingLivingExportWritesEveryName()
+        Dim file As String = WriteFile("tree.ged", SmallTree)
+        Dim f1 As Form1 = LoadTree(file)
+        filedir = Path.GetDirectoryName(file.Replace("\", "/"))
+        Answering(Sub() f1.mnuloadsaveliving.PerformClick())
+        Assert.Contains("1 NAME living/", System.IO.File.ReadAllText(filedir & "/treeliving.ged"))
+        Answering(Sub() f1.mnuloadsavepaf.PerformClick())
+        Dim saved As String = System.IO.File.ReadAllText(f1.CMDialog1Save.FileName.Replace("\", "/"))
+        Assert.Contains("1 NAME Paul /Smith/", saved)
+        Assert.DoesNotContain("living", saved)
+    End Sub
+
     ' Multiple branches: each root clicked in List4 numbers its people on from the last root,
     ' ready for the save that the tick starts.
     <Fact>
