@@ -1108,9 +1108,10 @@ L555:
         Label1.Text = "Gedcom format file " & family & " now in memory"
         Exit Sub
 L76:
-        ' Error 62 is input past end of file: parsing ends and processing continues at L552. Any
+        ' Input past end of file (error 62; Mono's run-time raises it as error 5, an
+        ' EndOfStreamException): parsing ends and processing continues at L552. Any
         ' other error resumes at the statement after the one that failed, and loading goes on.
-        If Err.Number = 62 Then Resume L552
+        If Err.Number = 62 Or TypeOf Err.GetException() Is System.IO.EndOfStreamException Then Resume L552
         Resume Next
         FileClose(1)
         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.Default

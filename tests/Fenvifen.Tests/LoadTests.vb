@@ -21,4 +21,13 @@ Public Class LoadTests
         Assert.Equal("4 Mill Lane", addr(4))
     End Sub
 
+    ' A file cut off before its "0 TRLR" line ends the load at end of file, its last line read.
+    <Fact>
+    Public Sub AFileWithoutItsTrailerLoadsToItsLastLine()
+        Dim f1 As Form1 = LoadTree(WriteFile("tree.ged", SmallTree.Replace("0 TRLR" & vbCrLf, "1 MARR" & vbCrLf & "2 PLAC Bradford" & vbCrLf)))
+        Assert.Equal("Gedcom format file tree.ged now in memory", f1.Label1.Text)
+        Assert.Equal(5, CInt(ilast))
+        Assert.Equal("Bradford", Trim(fmplac(2)))
+    End Sub
+
 End Class
