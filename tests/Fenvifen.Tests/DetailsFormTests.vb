@@ -173,6 +173,7 @@ Public Class DetailsFormTests
         For i As Integer = 6 To 41
             more &= "0 @I" & i & "@ INDI" & vbCrLf & "1 NAME Extra" & i & " /Green/" & vbCrLf & "1 SEX F" & vbCrLf
         Next
+        Main_Renamed() ' the start: this copy is the introductory version
         Dim f1 As Form1 = LoadTree(WriteFile("tree.ged", SmallTree.Replace("0 @F1@ FAM", more & "0 @F1@ FAM")))
         Dim d As Form3exp = Details(f1, 5)
         Dim titles As String = Answering(Sub() d.Command10.PerformClick())
