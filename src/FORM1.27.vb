@@ -41,6 +41,8 @@ Partial Friend Class Form1
 		Grid3.Top = Picture2.Top + Picture2.Height + Label2.Height
 		Panel1.Top = Picture2.Top + Picture2.Height + Label2.Height
 		' List4 is pinned above Label1, and List2 and List3 stretch down to meet it.
+		Static list4base As Integer = List4.Height
+		List4.Height = VB6.TwipsToPixelsY(1.15 * VB6.PixelsToTwipsY(list4base))
 		List4.Top = Me.Height - Label1.Height - List4.Height
 		List2.Height = List4.Top - List2.Top
 		List3.Height = List4.Top - List2.Top
@@ -48,7 +50,6 @@ Partial Friend Class Form1
 		List6.Height = List1.Height
 		Grid3.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Label1.Top) - VB6.PixelsToTwipsY(List1.Top))
 		Panel1.Height = VB6.TwipsToPixelsY(VB6.PixelsToTwipsY(Label1.Top) - VB6.PixelsToTwipsY(List1.Top))
-		List4.Height = VB6.TwipsToPixelsY(1.15 * VB6.PixelsToTwipsY(List4.Height))
 		
 		' Text2 exactly overlays List4.
 		Text2.Left = List4.Left
@@ -181,6 +182,7 @@ Partial Friend Class Form1
 				Dim penitsr As System.Drawing.Font = New Font(CStr(options(5)), textfontsize, FontStyle.Italic)
 				Dim penit As System.Drawing.Font = New Font(CStr(options(5)), titlefontsize, FontStyle.Italic)
 				Dim pengr As System.Drawing.Graphics = CreateGraphics()
+				pennsr.Dispose() : penitsr.Dispose() : penit.Dispose() : pengr.Dispose()
 				Dim gh As Single
 				arrangecols(lstpatcousins, lstpatcousins1, lstpatcousins2)
 				arrangecols(lstmatcousins, lstmatcousins1, lstmatcousins2)
@@ -361,6 +363,7 @@ Partial Friend Class Form1
 					ms = 0
 					Cursor.Current = Cursors.Default 'back to nornal cursor
 					Label2.Text = "Tree preparation cancelled ... please select from menu or toolbar"
+					pengrsmall.Dispose() : penitsmall.Dispose() : penit.Dispose() : pengr.Dispose()
 					Exit Sub
 				End If
 				' Rebuilds the tree limited to the generations that fit before it is measured for
@@ -379,6 +382,7 @@ Partial Friend Class Form1
 				Else
 					ww = 1 * ((pengr.MeasureString("Ggggggggg GGGGGGGGGG", pengrsmall).Width) + (pengr.MeasureString("[999]", pengrsmall).Width * options(16)))
 				End If
+				pengrsmall.Dispose() : penitsmall.Dispose() : penit.Dispose() : pengr.Dispose()
 				' Fits as many whole name widths as the page holds, then widens each to share the
 				' page evenly. For example, 750 / 160 gives 4 columns of 187.5.
 				columns = Int(traritems / ww)
