@@ -105,6 +105,7 @@ Partial Friend Class Form1
 				Call tradchart()
 				If tutor = 1 Then Form16.Show()
 			ElseIf ms = 28 Then 
+				If VB.InStr(cellText, "[") > 0 Then personIndex = Val(VB.Mid(cellText, InStr(cellText, "[") + 1))
 				Call form18fill(personIndex)
 				' ms returns to 0 so the next grid click opens the person's option menu again
 				' instead of repeating this action.
