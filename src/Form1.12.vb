@@ -453,9 +453,9 @@ DESEROR1:
 					Else
 						mnustrippic.Enabled = True
 					End If
-					mnustripdesc.Enabled = True
-					mnustriptrad.Enabled = True
-					mnustripancest.Enabled = True
+					mnustripdesc.Enabled = (z <> 0)
+					mnustriptrad.Enabled = (z <> 0)
+					mnustripancest.Enabled = Not (famc(idsel) = 0 And fama(idsel) = 0)
 					mnustripblank3.Visible = True
 					Exit Sub
 				End If
@@ -482,6 +482,7 @@ SELECTERROR3:
 		End If
 		' ms = 28 is the only mode cleared here; the chart modes above leave ms as it is.
 		If ms = 28 Then
+			If InStr(List1.Text, "[") > 0 Then ptr = Val(Mid(List1.Text, InStr(List1.Text, "[") + 1))
 			Call form18fill(ptr)
 			ms = 0
 			If tutor = 1 Then Form16.Show()
