@@ -63,6 +63,9 @@ Partial Class Form1
             ' values from the previous selection.
             If options(75) = 1 Then Exit Sub 'if fast mode and idsel>0 and not in editing or other mode then come here to examine and don't update screen. It is enough to change left line.
             listnumb = 2        'set so right mouse click will display menu
+            mnustripancest.Enabled = True
+            mnustripdesc.Enabled = True
+            mnustriptrad.Enabled = True
             If famc(idsel) = 0 And fama(idsel) = 0 Then
                 mnustripancest.Enabled = False
             Else
@@ -95,9 +98,6 @@ Partial Class Form1
             selecttext = List2.Text                         'for drag purposes
             ' The picture item is enabled when any of the three photo slots, 0 to 2, holds a name.
             If photoname(0, idsel) = "" And photoname(1, idsel) = "" And photoname(2, idsel) = "" Then mnustrippic.Enabled = False Else mnustrippic.Enabled = True
-            mnustripancest.Enabled = True
-            mnustripdesc.Enabled = True
-            mnustriptrad.Enabled = True
             Exit Sub
         ElseIf ms = 23 Then
             On Error Resume Next
