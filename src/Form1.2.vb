@@ -309,7 +309,7 @@ Partial Friend Class Form1
         '
         Me.mnusetpage.ForeColor = System.Drawing.Color.Black
         Me.mnusetpage.Name = "mnusetpage"
-        Me.mnusetpage.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
+        Me.mnusetpage.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Shift Or System.Windows.Forms.Keys.P), System.Windows.Forms.Keys)
         Me.mnusetpage.Size = New System.Drawing.Size(350, 22)
         Me.mnusetpage.Text = "&Page Setup and Printer Selection ..."
         '
