@@ -83,9 +83,9 @@ Partial Friend Class Form1
         task = ""
         PrintLine(1, "</FONT>")
         PrintLine(1, "<P>")
-        PrintLine(1, "<FONT FACE=" & options(5) & "><SMALL><SMALL>This page " & tmp2 & ".htm produced on " & VB6.Format(Now, "Medium Date") & " using Teltaro v5.02 </SMALL></SMALL></FONT>")
+        PrintLine(1, "<FONT FACE=""" & options(5) & """><SMALL><SMALL>This page " & tmp2 & ".htm produced on " & VB6.Format(Now, "Medium Date") & " using Teltaro v5.02 </SMALL></SMALL></FONT>")
         PrintLine(1, "<BR>")
-        PrintLine(1, "<FONT FACE=" & options(5) & "><SMALL><SMALL>from file " & family & " updated " & subdate & "</SMALL></SMALL></FONT>")
+        PrintLine(1, "<FONT FACE=""" & options(5) & """><SMALL><SMALL>from file " & family & " updated " & subdate & "</SMALL></SMALL></FONT>")
         PrintLine(1, "</BODY></HTML>")
 
         FileClose(1)
