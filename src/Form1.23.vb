@@ -76,6 +76,7 @@ tradc1:
 			mnupafclosescreen_Click(mnupafclosescreen, New System.EventArgs())
 			Cursor.Current = System.Windows.Forms.Cursors.Default
 			Label2.Text = "Please click on a name or select from the menu or toolbar"
+			gfx.Dispose()
 			Exit Sub
 		End If
 		
@@ -224,7 +225,7 @@ tradc1:
 				If (tradgrid(cm, j, 3) And 24) = 16 Or (tradgrid(cm, j, 3) And 46) = 6 Then
 					mx = cm
 					Do While tradgrid(mx - 1, j, 1) = 0
-						For n2 = 1 To 5
+						For n2 = 1 To 6
 							tradgrid(mx - 1, j, n2) = tradgrid(mx, j, n2)
 							tradgrid(mx, j, n2) = 0
 						Next 
@@ -281,6 +282,7 @@ tradc1:
             myDataRow.Height = 100
 		Next 
 		gr = gfx.MeasureString("X", Grid3.Font)
+		gfx.Dispose()
 		pad2 = "------------------"
 		pad3 = "----------          "
 		pad4 = "          ----------"
@@ -426,7 +428,10 @@ tradc3:
 		
 		'spouse
 		If str = 0 Then
-			ids(idcounter, 4) = ids(idcounter, 4) - 32
+			For px = idcounter To 1 Step -1
+				If ids(px, 2) = g Then Exit For
+			Next
+			ids(px, 4) = ids(px, 4) And Not 32
 		Else
             idcounter = idcounter + 1
 			validid(str) = validid(str) + 1
@@ -495,6 +500,7 @@ tradchart_err:
 		End If
 		'Fatal error has occurred
 		Erase surx
+		gfx.Dispose()
 		Cursor.Current = System.Windows.Forms.Cursors.Default
 		ms = 0
 		mnupafclosescreen.Enabled = True
