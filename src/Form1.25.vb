@@ -52,7 +52,7 @@ Partial Friend Class Form1
             End If
 
             ' Reading stops at the trailer record or when the file runs out.
-            If EOF(1) = True Or a = "0 TRLR" Then
+            If a = "0 TRLR" Then
                 Exit Do
             End If
 
@@ -71,7 +71,7 @@ Partial Friend Class Form1
                 famstring(UBound(famstring)) = a
                 ReDim Preserve famstring(UBound(famstring) + 1)
             End If
-        Loop
+        Loop Until EOF(1)
 
         FileClose(1)
 
@@ -126,6 +126,7 @@ ErrHandler: 'User pressed Cancel button
     Public Sub allrellist()
         Dim first As Short
         Dim I As Short
+        Dim incomplete As Boolean
 
         On Error GoTo ErrHandler
 
@@ -204,6 +205,7 @@ ErrHandler: 'User pressed Cancel button
 
         ' Uses first, because idsel now holds the last relative processed.
         Label2.Text = "List of relatives of " & foresur(first)
+        If incomplete Then Label2.Text = Label2.Text & " (some entries could not be processed)"
 
         List5.BringToFront()
 
@@ -219,6 +221,7 @@ ErrHandler: 'User pressed Cancel button
         Exit Sub
 ErrHandler:
         'User pressed Cancel button
+        incomplete = True
         Resume Next
     End Sub
 End Class
