@@ -295,6 +295,12 @@ Partial Friend Class Form1
             PrintPreviewDialog1.ShowDialog()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+        Finally
+            If gp IsNot Nothing Then gp.Dispose()
+            If tg IsNot Nothing Then tg.Dispose()
+            If tf IsNot Nothing Then tf.Dispose()
+            If tb IsNot Nothing Then tb.Dispose()
+            If ttitlefont IsNot Nothing Then ttitlefont.Dispose()
         End Try
 
     End Sub
