@@ -332,6 +332,10 @@ Partial Friend Class Form1
         rightwidth = wgcolwidth(4) + wgcolwidth(5) + wgcolwidth(6) + wgcolwidth(7) + wgcolwidth(8)
         ' halfwidth keeps the larger of the two halves.
         If rightwidth > leftwidth Then halfwidth = rightwidth Else halfwidth = leftwidth
+        namefont.Dispose()
+        ActualFont.Dispose()
+        titlefont.Dispose()
+        dc.Dispose()
 
     End Sub
 
