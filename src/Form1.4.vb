@@ -89,10 +89,13 @@ Partial Friend Class Form1
         'id(1) is the selected id, id(2) is father, id(3) mother etc
         'adflag is an array to keep track of whether id used
         'array ancestor may be used more than once because of overlap
+        For i = 1 To 127
+            id(i) = 0
+        Next i
         id(1) = idsel
         ' Ancestor numbering keeps father of slot i at 2i and mother at 2i+1, so filling slots
         ' 1-63 reaches slot 127. Worked: mother in 3 gives her parents 6 and 7. A slot with no
-        ' person stays at whatever value it already held.
+        ' person stays at 0.
         For i = 1 To 63
             If id(i) Then
                 ' With options(76)=0 the birth family (famc) is tried before the adoptive family
@@ -451,6 +454,8 @@ Partial Friend Class Form1
         ms = 0
         'enable page close
         Me.mnupafclosescreen.Enabled = True
+        g.Dispose()
+        pen1.Dispose()
         Exit Sub
 ascf1:
         Resume Next
