@@ -7,7 +7,6 @@ Partial Friend Class Form1
 	Private Sub branchsave()
         Dim ufam, ufile As Short
         Dim fp() As Short
-        Dim gendername As String
         On Error GoTo ErrorHandler
         ' Values up to 34 start a new numbering. At 35 and 36 the mapping arrays from earlier
         ' roots are kept.
@@ -76,16 +75,15 @@ ChildExit_Label:
 			fm((g)) = 0
 		End If
 		famid((g)) = fams(k((g)), zchildid((g)))
-        gendername = UCase(zsex(zchildid((g))))
         If validfam(famid(g)) = 0 Then
             validfam(famid(g)) = 1
             famcounter = famcounter + 1
             newfam(famid(g)) = famcounter
             reversfam(famcounter) = famid(g)
         End If
-        ' A male's partner is held in f(2, family) and anyone else's in f(1, family). cmdcomp puts
+        ' The partner is whichever of f(1, family) and f(2, family) does not hold this person. cmdcomp puts
         ' the man first, so f(1) holds the man and f(2) the woman.
-        If gendername = "M" Then
+        If f(1, famid((g))) = zchildid((g)) Then
             spouseid((g)) = f(2, famid((g)))
         Else
             spouseid((g)) = f(1, famid((g)))
