@@ -83,7 +83,7 @@ name2:
 		' dialog having left the current directory at the chosen folder.
 		If CurDir() = initdir Then
 			
-			retval = MsgBox("Your are choosing to save your file in the same folder as the Teltaro program.   You are strongly advised NOT to do this, as you may lose your data if you update the program at a future date.   You are recommended to save your file" & " in the '(My) Documents' folder (or a sub-folder inside that folder) - by clicking on 'Cancel' and choosing a different location (for example" & ", by clicking on the '(My) Documents' icon when the 'save as' dialog box re-appears.   If you wish, nevertheless, to save your file in the program folder, click on OK", MsgBoxStyle.OKCancel + MsgBoxStyle.Critical + MsgBoxStyle.Question + MsgBoxStyle.DefaultButton2, "File Save Location Advice")
+			retval = MsgBox("Your are choosing to save your file in the same folder as the Teltaro program.   You are strongly advised NOT to do this, as you may lose your data if you update the program at a future date.   You are recommended to save your file" & " in the '(My) Documents' folder (or a sub-folder inside that folder) - by clicking on 'Cancel' and choosing a different location (for example" & ", by clicking on the '(My) Documents' icon when the 'save as' dialog box re-appears.   If you wish, nevertheless, to save your file in the program folder, click on OK", MsgBoxStyle.OKCancel + MsgBoxStyle.Critical + MsgBoxStyle.DefaultButton2, "File Save Location Advice")
 		End If
 		
 		If retval = 2 Then GoTo name1
@@ -122,13 +122,13 @@ name3:
 		PrintLine(1, "<TITLE>" & title & "</TITLE>")
 		PrintLine(1, "<STYLE>")
 		PrintLine(1, "<!--")
-		PrintLine(1, "   TD {font-face:" & options(5) & "}")
+		PrintLine(1, "   TD {font-family:" & options(5) & "}")
 		PrintLine(1, "-->")
 		PrintLine(1, "</STYLE>")
 		PrintLine(1, "</HEAD>")
 		PrintLine(1, "<BODY>")
 		PrintLine(1, "<P>")
-		PrintLine(1, "<FONT FACE=" & options(5) & "><BIG><BIG><I><B>" & title & "</B></I></BIG></BIG></FONT>")
+		PrintLine(1, "<FONT FACE=""" & options(5) & """><BIG><BIG><I><B>" & title & "</B></I></BIG></BIG></FONT>")
 		PrintLine(1, "<P>")
 		' The chart uses seven columns, each 10% wide (set in the second row). The thirty-one
 		' person rows that follow take order(4 * k) for row k = 1 to 31. That gives 16
@@ -403,8 +403,8 @@ name3:
 		PrintLine(1, " </TR>")
 		PrintLine(1, "</TABLE>")
 		PrintLine(1, "<P>")
-		' The footer names the suggested file name built above, not the name picked in the dialog.
-		PrintLine(1, "<SMALL><SMALL>This page " & name_Renamed & ".htm produced on " & VB6.Format(Now, "Medium Date") & " using Teltaro v5.02</SMALL></SMALL>")
+		' The footer names the file picked in the dialog.
+		PrintLine(1, "<SMALL><SMALL>This page " & System.IO.Path.GetFileName(CMDialog1Save.FileName) & " produced on " & VB6.Format(Now, "Medium Date") & " using Teltaro v5.02</SMALL></SMALL>")
 		PrintLine(1, "<BR>")
 		PrintLine(1, "<SMALL><SMALL>from file " & family & " updated " & subdate & "</SMALL></SMALL>")
 		PrintLine(1, "</FONT></BODY></HTML>")
