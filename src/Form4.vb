@@ -529,6 +529,14 @@ Friend Class Form4
                 task2 = ""
                 Exit Sub
             End If
+            If Val(famlbl.Text) > flast Then
+                ' A new family exists only on screen, so the list item itself is moved.
+                task2 = ""
+                Dim moved As Object = childlist.Items.Item(currpos - 1)
+                childlist.Items.RemoveAt(currpos - 1)
+                childlist.Items.Insert(newpos - 1, moved)
+                Exit Sub
+            End If
             If currpos < newpos Then
                 For pos = currpos To newpos - 1
                     f(2 + pos, subj) = f(2 + pos + 1, subj)
