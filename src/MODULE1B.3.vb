@@ -23,7 +23,7 @@ Partial Module MODULE1B
 		Form1.List4.Items.Clear()
 		
 		'If there are no individuals in database then do nothing
-		If flast > 1 Then 
+		If flast > 0 Then 
 			
 			'Output text
 			Form1.List4.Font = Microsoft.VisualBasic.Compatibility.VB6.FontChangeItalic(Form1.List4.Font, True)
