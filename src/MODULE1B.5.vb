@@ -53,11 +53,12 @@ Module MODULE1B
             cury = piccury
             e.Graphics.DrawLine(Pens.Black, piccurx, piccury, piccurx, piccury + fontsize.Height) ' Draws bar in the centre of a longer string. 
             piccury = cury
-        Else
+        ElseIf txt <> "==" Then
             ' Centres the text on the column: centre 300 and text width 81 give x = 259.5, stored
             ' as 260. No routine here advances piccury.
             piccurx = piccurx - (0.5 * (e.Graphics.MeasureString(txt, font)).Width)
             e.Graphics.DrawString(txt, font, Brushes.Black, piccurx, piccury)
+            font.Dispose()
             Exit Sub
         End If
         If txt = "==" Then
@@ -66,6 +67,7 @@ Module MODULE1B
             e.Graphics.DrawLine(Pens.Black, piccurx, CSng(piccury + 0.3 * fontsize.Height), piccurx, piccury + fontsize.Height) 'sdraws bar in the centre of a longer string.
             piccury = cury
         End If
+        font.Dispose()
     End Sub
 
     ''' <summary>
@@ -82,9 +84,10 @@ Module MODULE1B
             cury = piccury
             e.Graphics.DrawLine(Pens.Black, piccurx, piccury, piccurx, piccury + fontsize.Height)
             piccury = cury
-        Else
+        ElseIf txt <> "==" Then
             piccurx = piccurx - (0.5 * (e.Graphics.MeasureString(txt, font)).Width)
             e.Graphics.DrawString(txt, font, Brushes.Black, piccurx, piccury)
+            font.Dispose()
             Exit Sub
         End If
         If txt = "==" Then
@@ -93,6 +96,7 @@ Module MODULE1B
             e.Graphics.DrawLine(Pens.Black, piccurx, CSng(piccury + 0.3 * fontsize.Height), piccurx, piccury + fontsize.Height)
             piccury = cury
         End If
+        font.Dispose()
     End Sub
 
     ''' <summary>
@@ -125,6 +129,7 @@ Module MODULE1B
                 e.Graphics.DrawString(txt, font, Brushes.Black, piccurx, piccury)
         End Select
         'options(22) normal disply fgcolour
+        font.Dispose()
     End Sub
 
     ''' <summary>
@@ -156,6 +161,7 @@ Module MODULE1B
             Case Else
                 e.Graphics.DrawString(txt, font, Brushes.Black, piccurx, piccury)
         End Select   'options(24) is highlight fg colour
+        font.Dispose()
     End Sub
 
     ''' <summary>
@@ -169,6 +175,7 @@ Module MODULE1B
         piccurx = wgcoledge(col)
         piccurx = piccurx - (0.5 * (e.Graphics.MeasureString(txt, font)).Width)
         e.Graphics.DrawString(txt, font, Brushes.Black, piccurx, piccury)
+        font.Dispose()
     End Sub
 
     Public Sub prcentreitalic(ByVal e As Printing.PrintPageEventArgs, ByRef col As Short, ByRef txt As String)
@@ -197,6 +204,7 @@ Module MODULE1B
                 e.Graphics.DrawString(txt, font, Brushes.Black, piccurx, piccury)
         End Select
         'options(22) normal disply fgcolour, options(24)is highlight fg colour
+        font.Dispose()
     End Sub
 
     Public Sub prcentrehighlight(ByVal e As Printing.PrintPageEventArgs, ByRef col As Short, ByRef txt As String)
@@ -224,6 +232,7 @@ Module MODULE1B
             Case Else
                 e.Graphics.DrawString(txt, font, Brushes.Black, piccurx, piccury)
         End Select   'options(24) is highlight fg colour
+        font.Dispose()
     End Sub
 
     ''' <summary>
