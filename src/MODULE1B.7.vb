@@ -64,6 +64,7 @@ Partial Module MODULE1B
 		' Reset on every call because the options(41) = 3 branch rewrites these captions.
 		formsetup.Option4f.Text = "Other Language/Font"
 		formsetup.Label1.Text = ""
+		formsetup.Label4.Visible = False
 		
 		' options(41) is expected to be 0 to 3; any other value leaves the radio buttons and
 		' Combo1 as they were.
