@@ -283,7 +283,7 @@ Partial Module MODULE1B
                     bp = 1
                     PrintLine(bp, "<BR>")
 
-                    For b = 1 To Len(Trim(notes2(i)))
+                    For b = 1 To Len(RTrim(notes2(i)))
 
                         ' A carriage return in notes2 becomes a line break in the file plus a
                         ' <BR>. Each space becomes its own "&nbsp; " line so runs of spaces
