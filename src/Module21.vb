@@ -47,7 +47,8 @@ CleanUp:
             olddate = Left(olddate, j - 1) & "5" & Mid(olddate, j + 1)
         End If
         ' Ordinal endings are removed so that "4th May 1850" becomes "4 May 1850". The same
-        ' letters are removed anywhere they appear in the text, not only after a number.
+        ' letters are removed anywhere they appear in the text, not only after a number, except
+        ' that "ND" stays while "AROUND" appears.
         Do While InStr(UCase(olddate), "TH") > 0
             j = InStr(UCase(olddate), "TH")
             olddate = Left(olddate, j - 1) & Mid(olddate, j + 2)
@@ -56,13 +57,13 @@ CleanUp:
             j = InStr(UCase(olddate), "RD")
             olddate = Left(olddate, j - 1) & Mid(olddate, j + 2)
         Loop
-        Do While InStr(UCase(olddate), "ND") > 0
+        Do While InStr(UCase(olddate), "ND") > 0 And InStr(UCase(olddate), "AROUND") = 0
             j = InStr(UCase(olddate), "ND")
             olddate = Left(olddate, j - 1) & Mid(olddate, j + 2)
         Loop
-        ' The whole loop is skipped when "UST" appears anywhere in the text, so AUGUST is never
-        ' shortened. In that case any "st" ending elsewhere in the text also stays.
-        Do While InStr(UCase(olddate), "ST") > 0 And InStr(UCase(olddate), "UST") = 0
+        ' The whole loop is skipped when "UST" or "POST" appears anywhere in the text, so AUGUST
+        ' and POST are never shortened. In that case any "st" ending elsewhere in the text also stays.
+        Do While InStr(UCase(olddate), "ST") > 0 And InStr(UCase(olddate), "UST") = 0 And InStr(UCase(olddate), "POST") = 0
             j = InStr(UCase(olddate), "ST")
             olddate = Left(olddate, j - 1) & Mid(olddate, j + 2)
         Loop
@@ -1016,7 +1017,7 @@ L1:
         Dim p As Short
         Dim dispst As String
         For j = 1 To ch(i)
-            If f(2 + j, i) = i Then GoTo L1
+            If f(2 + j, i) = wfgp Then GoTo L1
             If options(73) = 0 Then
                 dispst = f(2 + j, i) & " " & Trim(forenm(f(2 + j, i))) & " " & Trim(surnm(f(2 + j, i)))
             Else
