@@ -138,8 +138,14 @@ e:
         ww = temppw / columns
 
         Label29.Text = CStr(Int(columns)) & " names per page"
+        G.Dispose()
+        namefont.Dispose()
+        datefont.Dispose()
         Exit Sub
 skipf:
+        G.Dispose()
+        namefont.Dispose()
+        datefont.Dispose()
     End Sub
 
     Private Sub _cmdtab_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _cmdtab_0.Click
