@@ -75,13 +75,6 @@ Partial Friend Class Form1
 								mnustrippic.Enabled = True
 							End If
 							showindimenu()
-							' These three items are disabled only around the showindimenu call
-							' above and are re-enabled straight after it, so each person's menu
-							' starts with them enabled and only that person's own data can disable
-							' them.
-							mnustripancest.Enabled = True
-							mnustripdesc.Enabled = True
-							mnustriptrad.Enabled = True
 							Exit Sub
 						End If
 					End If
