@@ -111,8 +111,8 @@ Partial Friend Class Form1
 				Print(1, "<A NAME = " & Chr(34) & "d" & VB.Trim(Str(idsel)) & Chr(34) & "><!-- --></A>")
 			End If
 			
-			PrintLine(1, "<FONT FACE=" & options(5) & "><BIG><BIG><I><B>" & title & "</B></I></BIG></BIG></FONT>")
-			PrintLine(1, "<FONT FACE=" & options(5) & ">")
+			PrintLine(1, "<FONT FACE=""" & options(5) & """><BIG><BIG><I><B>" & title & "</B></I></BIG></BIG></FONT>")
+			PrintLine(1, "<FONT FACE=""" & options(5) & """>")
 			PrintLine(1, "<P>")
 			PrintLine(1, "|- <I>subject</I><BR>")
 			PrintLine(1, "&nbsp;&nbsp;&nbsp;&nbsp;&nbsp;&nbsp; |- <I>children</I><BR>")

@@ -57,7 +57,6 @@ Partial Friend Class Form1
 
     Public Sub mnusaveweb2_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mnusaveweb2.Click
         Dim n As Short
-        Dim tmp2 As String = ""
         task = "web2"
         On Error GoTo err_cancel
         ' An empty task after savenames means no file is to be written.
@@ -83,7 +82,7 @@ Partial Friend Class Form1
         task = ""
         PrintLine(1, "</FONT>")
         PrintLine(1, "<P>")
-        PrintLine(1, "<FONT FACE=""" & options(5) & """><SMALL><SMALL>This page " & tmp2 & ".htm produced on " & VB6.Format(Now, "Medium Date") & " using Teltaro v5.02 </SMALL></SMALL></FONT>")
+        PrintLine(1, "<FONT FACE=""" & options(5) & """><SMALL><SMALL>This page " & System.IO.Path.GetFileName(CMDialog1Save.FileName) & " produced on " & VB6.Format(Now, "Medium Date") & " using Teltaro v5.02 </SMALL></SMALL></FONT>")
         PrintLine(1, "<BR>")
         PrintLine(1, "<FONT FACE=""" & options(5) & """><SMALL><SMALL>from file " & family & " updated " & subdate & "</SMALL></SMALL></FONT>")
         PrintLine(1, "</BODY></HTML>")

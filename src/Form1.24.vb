@@ -223,7 +223,7 @@ clierr:
 		' When options(41) is above 1, the husband's name is wrapped in a font tag using
 		' options(91). When it is 1 the name is plain. Both need options(34) = 1.
 		If Len(hname(id(i))) > 0 AndAlso options(41) > 1 AndAlso options(34) = 1 Then 'show husband name in brackets
-			work1 = work1 & "<FONT FACE= " & options(91) & "> " & Trim(hname(id(i))) & "</FONT>" 'wife name requires husbands name
+			work1 = work1 & "<FONT FACE=""" & options(91) & """> " & Trim(hname(id(i))) & "</FONT>" 'wife name requires husbands name
 		End If 'end husband name>0 etc
 		If Len(hname(id(i))) > 0 AndAlso options(41) = 1 AndAlso options(34) = 1 Then 'show husband name in brackets
 			work1 = work1 & " " & Trim(hname(id(i))) 'wife name requires husbands name

@@ -108,9 +108,9 @@ use_given_id:
 		If task = "web2" Then Exit Sub
 		PrintLine(1, "</FONT>")
 		PrintLine(1, "<P>")
-		PrintLine(1, "<FONT FACE=" & options(5) & "><SMALL><SMALL>This page " & System.IO.Path.GetFileName(CMDialog1Save.FileName) & " produced on " & VB6.Format(Now(), "Medium Date") & " using Teltaro v5.02</SMALL></SMALL></FONT>")
+		PrintLine(1, "<FONT FACE=""" & options(5) & """><SMALL><SMALL>This page " & System.IO.Path.GetFileName(CMDialog1Save.FileName) & " produced on " & VB6.Format(Now(), "Medium Date") & " using Teltaro v5.02</SMALL></SMALL></FONT>")
 		PrintLine(1, "<BR>")
-		PrintLine(1, "<FONT FACE=" & options(5) & "><SMALL><SMALL>from file " & family & " updated " & subdate & "</SMALL></SMALL></FONT>")
+		PrintLine(1, "<FONT FACE=""" & options(5) & """><SMALL><SMALL>from file " & family & " updated " & subdate & "</SMALL></SMALL></FONT>")
 		PrintLine(1, "</BODY></HTML>")
 		FileClose(1)
 		Label1.Text = "Gedcom format file " & family & " now in memory"

@@ -160,9 +160,9 @@ saveitnow:
             ' topsurname, topname and the per-surname anchors are the targets of the in-page links
             ' written below.
             PrintLine(1, "<A NAME=" & Chr(34) & "topsurname" & Chr(34) & "><!-- --></A>")
-            PrintLine(1, "<FONT FACE=" & options(5) & "><BIG><BIG><I><B>" & "Index of Surnames included in this file" & "</B></I></BIG></BIG></FONT>")
+            PrintLine(1, "<FONT FACE=""" & options(5) & """><BIG><BIG><I><B>" & "Index of Surnames included in this file" & "</B></I></BIG></BIG></FONT>")
 
-            PrintLine(1, "<FONT FACE=" & options(5) & ">")
+            PrintLine(1, "<FONT FACE=""" & options(5) & """>")
 
 
             PrintLine(1, "<P>")
@@ -205,8 +205,8 @@ saveitnow:
             PrintLine(1, "<HR>")
             PrintLine(1, "<P>")
             PrintLine(1, "<A NAME=" & Chr(34) & "topname" & Chr(34) & "><!-- --></A>")
-            PrintLine(1, "<FONT FACE=" & options(5) & "><BIG><BIG><I><B>" & "Index of Individuals included in this file" & "</B></I></BIG></BIG></FONT>")
-            PrintLine(1, "<FONT FACE=" & options(5) & ">")
+            PrintLine(1, "<FONT FACE=""" & options(5) & """><BIG><BIG><I><B>" & "Index of Individuals included in this file" & "</B></I></BIG></BIG></FONT>")
+            PrintLine(1, "<FONT FACE=""" & options(5) & """>")
 
             PrintLine(1, "<P>")
             PrintLine(1, "<A HREF=" & Chr(34) & "#topsurname" & Chr(34) & ">return to top of surname index</A>")

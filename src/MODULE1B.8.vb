@@ -53,7 +53,7 @@ Partial Module MODULE1B
 
         Dim ae As Integer
         ae = 1
-        Print(ae, "<FONT FACE=Albertus Medium (W1)><BIG><BIG><I><B>" & "Information Page for " & System.Net.WebUtility.HtmlEncode(Trim(forenm(i))) & " " & System.Net.WebUtility.HtmlEncode(Trim(surnm(i))) & "</B></I></BIG></BIG></FONT>")
+        Print(ae, "<FONT FACE=""Albertus Medium (W1)""><BIG><BIG><I><B>" & "Information Page for " & System.Net.WebUtility.HtmlEncode(Trim(forenm(i))) & " " & System.Net.WebUtility.HtmlEncode(Trim(surnm(i))) & "</B></I></BIG></BIG></FONT>")
 
         ' Only the web2 output has a tree section, so the "find on tree" link to anchor d<n> is
         ' written only then.

@@ -200,8 +200,8 @@ htmlerror:
         ' build the welcome page
 
         PrintLine(1, "<A NAME=""welcome""><!-- --></A>")
-        PrintLine(1, "<FONT FACE=" & options(5) & "><BIG><BIG><I><B>" & "Welcome to the " & Form5.Text5.Text & " Genealogy Web Site" & "</B></I></BIG></BIG></FONT>")
-        PrintLine(1, "<FONT FACE=" & options(5) & ">")
+        PrintLine(1, "<FONT FACE=""" & options(5) & """><BIG><BIG><I><B>" & "Welcome to the " & Form5.Text5.Text & " Genealogy Web Site" & "</B></I></BIG></BIG></FONT>")
+        PrintLine(1, "<FONT FACE=""" & options(5) & """>")
 
         PrintLine(1, "<P>")
 
