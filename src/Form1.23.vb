@@ -18,7 +18,6 @@ Partial Friend Class Form1
 		Dim pad As String = ""
 		Dim pad2, pad3, pad4, pad5 As String
 		Dim str As Short
-		Dim sex As String
 		Dim ids(,) As Short
 		Dim dt() As Short
 		Dim psd() As Short
@@ -420,9 +419,8 @@ tradc3:
 		' fm(g) is 1 while more families of this person follow. It drives the spouse link bit 32.
 		If k(g) < zsp(zchildid(g)) Then fm(g) = 1 Else fm(g) = 0
 		famid(g) = fams(k(g), zchildid(g))
-		sex$ = UCase(zsex(zchildid(g)))
 		validfam(famid(g)) = validfam(famid(g)) + 1
-		If sex$ = "M" Then spouseid(g) = f(2, famid(g)) Else spouseid(g) = f(1, famid(g))
+		If f(1, famid(g)) = zchildid(g) Then spouseid(g) = f(2, famid(g)) Else spouseid(g) = f(1, famid(g))
 		surx(g) = UCase(RTrim(surnm(f(1, famid(g)))))
 		str = spouseid(g)
 		

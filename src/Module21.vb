@@ -445,7 +445,6 @@ L0:
         Dim q As Short
         Dim grface As Short
         Dim grmace As Short
-        Dim s As String
         Dim answer As String
         ' Every label in Panel1 whose name starts with "lbl" is blanked. Labels for relatives who
         ' do not exist therefore do not keep names from the person shown before.
@@ -569,10 +568,9 @@ L0:
         If ch(famc(i)) > 1 Then sibchild(i, Form1.lstsiblings, Form1.lstnephews, Form1.lstgtnephews)  'sibling and their children
         ' zsp gives the number of partner families, and fams(h, i) gives the h-th one.
         If zsp(i) > 0 Then   'partners and their children
-            s = UCase(zsex(i))
             For h = 1 To zsp(i)
                 k = fams(h, i)
-                If s = "M" Then m = f(2, k) Else m = f(1, k)
+                If f(1, k) = i Then m = f(2, k) Else m = f(1, k)
                 If options(73) = 0 Then
                     answer = m & " " & Trim(forenm(m)) & " " & Trim(surnm(m))
                 Else
