@@ -75,6 +75,7 @@ Public Class ChartTests
         Pick(f1, "Smith Paul")
         Assert.Equal("Chart Title;Save As;", Answering(Sub() f1.Command15.PerformClick()))
         Dim page As String = Saved("PaulSmithancest.htm")
+        Assert.Contains("<FONT FACE=""" & CStr(options(5)) & """>", page)
         Assert.Contains("<TITLE>Ancestry chart for Paul Smith</TITLE>", page)
         For Each who As String In {"Paul Smith", "Peter Smith", "Ann Jones", "John Smith", "Mary Brown"}
             Assert.Contains(">" & who, page)
@@ -204,6 +205,34 @@ Public Class ChartTests
         For n As Short = 4 To 5
             Assert.False(f1.ident(n).Visible OrElse f1.hline(n).Visible OrElse f1.vline(n).Visible)
         Next
+        ' Back in the history draws Peter's chart again straight after Paul's.
+        f1.mnupafasc.PerformClick()
+        Pick(f1, "Smith Paul")
+        f1.btnhback.PerformClick()
+        Assert.StartsWith("Peter Smith [3]", f1.ident(1).Text)
+        For n As Short = 4 To 5
+            Assert.False(f1.ident(n).Visible)
+        Next
+    End Sub
+
+    ' The families come first in the file and Ann stands first in hers with Peter, so each keeps
+    ' the sex of their own record: she is his partner in the wide family group and the tree.
+    <Fact>
+    Public Sub PartnerIsTheOtherOfTheFamilysTwoWhateverTheSex()
+        Dim families As String = SmallTree.Substring(SmallTree.IndexOf("0 @F1@")).Replace("1 HUSB @I3@" & vbCrLf & "1 WIFE @I4@", "1 HUSB @I4@" & vbCrLf & "1 WIFE @I3@")
+        Dim f1 As Form1 = Open("0 HEAD" & vbCrLf & families.Replace("0 TRLR", SmallTree.Substring(8, SmallTree.IndexOf("0 @F1@") - 8) & "0 TRLR"))
+        f1.mnupafwfg.PerformClick()
+        Pick(f1, "Smith Peter")
+        Assert.StartsWith("4 Ann Jones", Items(f1.lstpartners))
+        f1.mnupaftrad.PerformClick()
+        Pick(f1, "Smith John")
+        Dim cells As String = ""
+        For Each row As DataGridViewRow In f1.Grid3.Rows
+            For Each cell As DataGridViewCell In row.Cells
+                cells &= CStr(cell.Value) & vbLf
+            Next
+        Next
+        Assert.Contains("m Ann Jones [4]", cells)
     End Sub
 
 End Class

@@ -52,6 +52,18 @@ Public Class ExistingJobsTests
         Return System.IO.File.ReadAllText(file.Replace("\", "/"))
     End Function
 
+    ' Make New Family Group with Tom and Sue as the partners and Amy and Ben as their children,
+    ' as Form9 returns them to the form, before OK.
+    Private Function NewGroup(ByVal f1 As Form1) As Form4
+        Dim f4 As Form4 = Fenvifen.My.Forms.Form4
+        f1.mnupafgroupform.PerformClick()
+        f4.Label9.Text = "1 Tom Hill"
+        f4.spouselbl.Text = "2 Sue Lake"
+        f4.childlist.Items.Add("3    Amy Hill")
+        f4.childlist.Items.Add("4    Ben Hill")
+        Return f4
+    End Function
+
     <Fact>
     Public Sub AppendAddsTheSecondFileAfterTheFirstAsUntitled()
         Dim f1 As Form1 = Open(WriteFile("tree.ged", SmallTree))
@@ -191,12 +203,7 @@ Public Class ExistingJobsTests
     <Fact>
     Public Sub ViewDetailsStepsToTheNewFamilyAndReordersItsChildren()
         Dim f1 As Form1 = Open(WriteFile("loose.ged", Loose))
-        Dim f4 As Form4 = Fenvifen.My.Forms.Form4
-        f1.mnupafgroupform.PerformClick()
-        f4.Label9.Text = "1 Tom Hill"
-        f4.spouselbl.Text = "2 Sue Lake"
-        f4.childlist.Items.Add("3    Amy Hill")
-        f4.childlist.Items.Add("4    Ben Hill")
+        Dim f4 As Form4 = NewGroup(f1)
         f4.Command1.PerformClick()
 
         f1.mnuscrollfam.PerformClick()
@@ -211,6 +218,20 @@ Public Class ExistingJobsTests
         Assert.StartsWith("4    Ben Hill", f4.childlist.Items(0).ToString())
         f4.Command4.PerformClick()
         Assert.False(f4.Visible)
+    End Sub
+
+    ' Ctrl+R re-orders the children of a family not yet saved, in the list itself.
+    <Fact>
+    Public Sub ChildrenOfANewFamilyAreReorderedBeforeItIsSaved()
+        Dim f1 As Form1 = Open(WriteFile("loose.ged", Loose))
+        Dim f4 As Form4 = NewGroup(f1)
+        f4.childlist.SelectedIndex = 1
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f4, {New KeyEventArgs(Keys.Control Or Keys.R)})
+        f4.childlist.SelectedIndex = 0
+        Assert.Equal("4    Ben Hill" & vbLf & "3    Amy Hill" & vbLf, Items(f4.childlist))
+        f4.Command1.PerformClick()
+        Assert.Equal(4, CInt(f(3, 2)))
+        Assert.Equal(3, CInt(f(4, 2)))
     End Sub
 
     ' Make New Family Group by clicking on names: partner, partner, two children, Undo takes the

@@ -30,4 +30,18 @@ Public Class LoadTests
         Assert.Equal("Bradford", Trim(fmplac(2)))
     End Sub
 
+    ' A submitter with a plain number for its id is read as the submitter, not as a source.
+    <Fact>
+    Public Sub ANumberedSubmitterIsReadAsTheSubmitter()
+        LoadTree(WriteFile("tree.ged", SmallTree.Replace("0 TRLR", "0 @1@ SUBM" & vbCrLf & "1 NAME Sam Sender" & vbCrLf & "0 TRLR")))
+        Assert.Equal("Sam Sender", subname)
+    End Sub
+
+    ' A tree of one family lists its root people below the names.
+    <Fact>
+    Public Sub ATreeOfOneFamilyListsItsRootPeople()
+        Dim f1 As Form1 = LoadTree(WriteFile("tree.ged", SmallTree.Substring(0, SmallTree.IndexOf("0 @I4@")) & "0 @F1@ FAM" & vbCrLf & "1 HUSB @I1@" & vbCrLf & "1 WIFE @I2@" & vbCrLf & "1 CHIL @I3@" & vbCrLf & "0 TRLR" & vbCrLf))
+        Assert.Contains("Smith, John [1]", Items(f1.List4))
+    End Sub
+
 End Class

@@ -89,4 +89,14 @@ Public Class SaveTests
         Assert.Contains("d late summer 1970", notes1(1))
     End Sub
 
+    ' "around" and "post" hold letters that the clean-up of ordinal endings takes out.
+    <Fact>
+    Public Sub AroundAndPostAreReadAsPrefixes()
+        For Each given As String() In {New String() {"around 1850", "c 1850"}, New String() {"post 1850", "Aft 1850"}}
+            Dim result As String = ""
+            checkdates(given(0), result)
+            Assert.Equal(given(1), result)
+        Next
+    End Sub
+
 End Class
