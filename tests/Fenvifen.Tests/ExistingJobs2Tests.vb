@@ -1,8 +1,8 @@
 Imports System.Drawing
 Imports System.Windows.Forms
 
-' Issue 13, jobs 7 to 11. Where a job's own handler stops on a MsgBox or dialog, the test drives
-' what comes after that point, or the state the handler leaves for the next click.
+' More jobs of the main window. Where a job's own handler stops on a MsgBox or dialog, the test
+' drives what comes after that point, or the state the handler leaves for the next click.
 Public Class ExistingJobs2Tests
 
     ' John and Mary have Peter and Susan; Peter and Ann have Paul; Susan and George have Lucy;

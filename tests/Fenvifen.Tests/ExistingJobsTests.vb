@@ -1,8 +1,8 @@
 Imports System.Windows.Forms
 
-' Jobs the first commit already holds (issue 13, items 1 to 6), run through the program's own
-' handlers on the main window as a user clicks them. Dialogs are never shown: a test gives the
-' values the dialog would have given, or drives the handlers that follow it.
+' Jobs of the main window, run through the program's own handlers as a user clicks them.
+' Dialogs are never shown: a test gives the values the dialog would have given, or drives the
+' handlers that follow it.
 Public Class ExistingJobsTests
 
     ' Joe and Eve Hill (family 1) with their son Tom; Sue, Amy and Ben are in no family yet.
