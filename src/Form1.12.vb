@@ -413,6 +413,9 @@ DESEROR1:
 			If ptr > 0 And ptr <= ilast Then
 				If ms = 0 Then
 					idsel = ptr
+					mnustripancest.Enabled = True
+					mnustripdesc.Enabled = True
+					mnustriptrad.Enabled = True
 					If famc(idsel) = 0 And fama(idsel) = 0 Then mnustripancest.Enabled = False
 					'perform test to check whether modtree needed to disable descendants
 					Dim z As Short = 0
@@ -453,9 +456,6 @@ DESEROR1:
 					Else
 						mnustrippic.Enabled = True
 					End If
-					mnustripdesc.Enabled = (z <> 0)
-					mnustriptrad.Enabled = (z <> 0)
-					mnustripancest.Enabled = Not (famc(idsel) = 0 And fama(idsel) = 0)
 					mnustripblank3.Visible = True
 					Exit Sub
 				End If
