@@ -174,7 +174,7 @@ Partial Friend Class Form1
             End If
 
             If ms = 28 Then
-                form18fill(m)
+                form18fill(idsel)
                 ms = 0
                 If tutor = 1 Then Form16.Show()
                 Exit Sub
@@ -342,6 +342,7 @@ Partial Friend Class Form1
             End If
 
             If ms = 28 Then
+                If InStr(lst.Text, "[") > 0 Then m = Val(Mid(lst.Text, InStr(lst.Text, "[") + 1))
                 form18fill(m)
                 ms = 0
                 If tutor = 1 Then Form16.Show()

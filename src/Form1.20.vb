@@ -86,8 +86,8 @@ setdialog:
                 GoTo startsavepaf
             End If
         Else
-            ' Mode -2 saves to the current family path without any dialog and always asks for a
-            ' backup.
+            ' Mode -2 saves to the current family path without any dialog, and backs up the file
+            ' that is there.
             CMDialog1Save.FileName = filedir & "\" & family
         End If
         If InStr(UCase(CMDialog1Save.FileName), "UNTITLED") > 0 Then
@@ -105,7 +105,7 @@ setdialog:
                 GoTo startsavepaf
             End If
         Else
-            proceed = 6
+            If My.Computer.FileSystem.FileExists(CMDialog1Save.FileName) Then proceed = 6
         End If
 
         addspacenow = 0
@@ -126,8 +126,8 @@ setdialog:
         Directory.SetCurrentDirectory(filedir)
 SaveWarn4A:
         ' Compact mode renumbers people and families consecutively. People without sex M or F get
-        ' 0 and are skipped; for example, sexes M, blank, F map to 1, 0, 2. Families with no
-        ' husband, wife or first child get 0.
+        ' 0 and are skipped, as are their places in families; for example, sexes M, blank, F map
+        ' to 1, 0, 2. Families with no husband, wife or first child get 0.
         If ms = -1 Then
             nextid = 1
             nextifam = 1
@@ -477,13 +477,13 @@ Savepaf4:
                         GoTo Savepaf5
                     End If
                 End If
-                If ms = 32 And newid(n) <> 1 And validfam(famc(n)) > 0 Then
+                If ms = 32 And newid(n) <> 1 And validfam(fama(n)) > 0 Then
                     PrintLine(1, "1 FAMC @F" & Mid(Str(fama(n)), 2) & "@")
                     PrintLine(1, "2 PEDI Adopted")
                     PrintLine(1, "1 ADOP Yes")
                     PrintLine(1, "2 FAMC @F" & Mid(Str(fama(n)), 2) & "@")
                 End If
-                If ms = 31 And zzz <> 1 And validfam(famc(n)) > 0 Then
+                If ms = 31 And zzz <> 1 And validfam(fama(n)) > 0 Then
                     PrintLine(1, "1 FAMC @F" & Mid(Str(newfam(fama(n))), 2) & "@")
                     PrintLine(1, "2 PEDI Adopted")
                     PrintLine(1, "1 ADOP Yes")
@@ -525,7 +525,7 @@ Savepaf5:
                     End If
                 End If
                 If ms <> 31 Then
-                    If ms = -1 Then
+                    If ms = -1 And newpafnumber(f(1, y)) > 0 Then
                         PrintLine(1, "1 HUSB @I" & Mid(Str(newpafnumber(f(1, y))), 2) & "@")
                     End If
                 End If
@@ -540,7 +540,7 @@ Savepaf5:
                     End If
                 End If
                 If ms <> 31 Then
-                    If ms = -1 Then
+                    If ms = -1 And newpafnumber(f(2, y)) > 0 Then
                         PrintLine(1, "1 WIFE @I" & Mid(Str(newpafnumber(f(2, y))), 2) & "@")
                     End If
                 End If
@@ -557,7 +557,7 @@ Savepaf5:
                         End If
                     End If
                     If ms <> 31 Then
-                        If ms = -1 Then
+                        If ms = -1 And newpafnumber(f(z + 2, y)) > 0 Then
                             PrintLine(1, "1 CHIL @I" & Mid(Str(newpafnumber(f(z + 2, y))), 2) & "@")
                         End If
                     End If

@@ -265,32 +265,35 @@ showerror:
 
         ' The ratios compare the image to the space left under the text; above 1 means it will not
         ' fit. Example: a 2000x1500 image in a 650x800 area gives res 3.08 and res1 1.875.
-        res = System.Drawing.Image.FromFile(phototoprint).Width / align.Width
+        Dim photo As System.Drawing.Image = System.Drawing.Image.FromFile(phototoprint)
+        res = photo.Width / align.Width
         Dim res1 As Single
-        res1 = System.Drawing.Image.FromFile(phototoprint).Height / align.Height
+        res1 = photo.Height / align.Height
         ' When either side overflows, both sides are divided by the larger ratio, so the aspect is
         ' kept and the image fits. With the example, res wins and it prints 650 wide by 1500 /
         ' 3.08 = 487 high.
         If res > 1 Or res1 > 1 Then
             If res > res1 Then
-                rect1 = New RectangleF(e.MarginBounds.Left, ypos, e.MarginBounds.Width, System.Drawing.Image.FromFile(phototoprint).Height / res)
-                e.Graphics.DrawImage(System.Drawing.Image.FromFile(phototoprint), rect1)
+                rect1 = New RectangleF(e.MarginBounds.Left, ypos, e.MarginBounds.Width, photo.Height / res)
+                e.Graphics.DrawImage(photo, rect1)
             Else
-                rect2 = New RectangleF(e.MarginBounds.Left, ypos, System.Drawing.Image.FromFile(phototoprint).Width / res1, e.MarginBounds.Height - ypos + e.MarginBounds.Top)
-                e.Graphics.DrawImage(System.Drawing.Image.FromFile(phototoprint), rect2)
+                rect2 = New RectangleF(e.MarginBounds.Left, ypos, photo.Width / res1, e.MarginBounds.Height - ypos + e.MarginBounds.Top)
+                e.Graphics.DrawImage(photo, rect2)
             End If
         ElseIf res < 0.2 And res1 < 0.2 Then
-            rect3 = New RectangleF(e.MarginBounds.Left, ypos, System.Drawing.Image.FromFile(phototoprint).Width * 3, System.Drawing.Image.FromFile(phototoprint).Height * 3)
-            e.Graphics.DrawImage(System.Drawing.Image.FromFile(phototoprint), rect3)
+            rect3 = New RectangleF(e.MarginBounds.Left, ypos, photo.Width * 3, photo.Height * 3)
+            e.Graphics.DrawImage(photo, rect3)
         Else
             ' Otherwise it is drawn at its own size from the top-left of the remaining space.
-            e.Graphics.DrawImage(System.Drawing.Image.FromFile(phototoprint), leftpage, ypos)
+            e.Graphics.DrawImage(photo, leftpage, ypos)
         End If
         
 
 
         ' Always one page per photo.
         e.HasMorePages = False
+        photo.Dispose()
+        fmt.Dispose() : fmtu.Dispose() : fmth.Dispose()
 
 
     End Sub

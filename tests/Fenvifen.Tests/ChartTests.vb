@@ -161,6 +161,10 @@ Public Class ChartTests
         For Each who As String In {"1 John Smith", "2 Mary Brown", "3 Peter Smith", "4 Ann Jones", "5 Paul Smith"}
             Assert.Contains(who, shown)
         Next
+        ' A root family picked in List4 shows its first person.
+        f1.mnupafwfg.PerformClick()
+        f1.List4.SelectedIndex = f1.List4.FindString("Smith, John [1]")
+        Assert.StartsWith("2 Mary Brown", Items(f1.lstpartners))
     End Sub
 
     <Fact>
@@ -213,6 +217,18 @@ Public Class ChartTests
         For n As Short = 4 To 5
             Assert.False(f1.ident(n).Visible)
         Next
+    End Sub
+
+    ' Both branch saves write an adoption whose family is in the branch, when the child has no
+    ' birth family.
+    <Theory>
+    <InlineData("mnuloadsavebrone")>
+    <InlineData("mnuloadsavebrret")>
+    Public Sub BranchSaveKeepsAnAdoptionIntoTheBranch(ByVal menu As String)
+        Dim f1 As Form1 = Open(SmallTree.Replace("1 SEX M" & vbCrLf & "1 FAMC @F2@", "1 SEX M" & vbCrLf & "1 ADOP Yes" & vbCrLf & "2 FAMC @F2@"))
+        CallByName(f1, menu & "_Click", CallType.Method, f1, EventArgs.Empty)
+        Answering(Sub() Pick(f1, "Smith John"), "Save|OK|Yes", Path.Combine(filedir, "branch.ged"))
+        Assert.Contains("1 NAME Paul /Smith/" & vbCrLf & "1 SEX M" & vbCrLf & "1 FAMC @F2@" & vbCrLf & "2 PEDI Adopted" & vbCrLf & "1 ADOP Yes" & vbCrLf & "2 FAMC @F2@", Saved("branch.ged"))
     End Sub
 
     ' The families come first in the file and Ann stands first in hers with Peter, so each keeps

@@ -18,6 +18,23 @@ Public Class SaveTests
         Assert.StartsWith("Teltaroparameterfile", System.IO.File.ReadAllText(stem & "ftr"))
         Assert.Equal(5, Split(saved, "@ INDI").Length - 1)
         Assert.Contains("0 @F2@ FAM" & vbCrLf & "1 HUSB @I3@" & vbCrLf & "1 WIFE @I4@" & vbCrLf & "1 CHIL @I5@" & vbCrLf, saved)
+        ' With the file gone there is nothing to back up, and the save writes it again.
+        System.IO.File.Delete(stem & "ged")
+        f1.mnuloadsavequick.PerformClick()
+        Assert.Equal(saved, System.IO.File.ReadAllText(stem & "ged"))
+    End Sub
+
+    ' A compact save leaves out a person with no sex, and with them their place in the family.
+    <Fact>
+    Public Sub CompactSaveLeavesNoLinkToAPersonItDrops()
+        Dim file As String = WriteFile("tree.ged", SmallTree.Replace("1 NAME Paul /Smith/" & vbCrLf & "1 SEX M" & vbCrLf, "1 NAME Paul /Smith/" & vbCrLf))
+        Dim f1 As Form1 = LoadTree(file)
+        filedir = Path.GetDirectoryName(file.Replace("\", "/"))
+        Answering(Sub() f1.mnuloadsavecomp.PerformClick())
+        Dim saved As String = System.IO.File.ReadAllText(filedir & "/treecompact.ged")
+        Assert.Equal(4, Split(saved, "@ INDI").Length - 1)
+        Assert.Contains("0 @F2@ FAM" & vbCrLf & "1 HUSB @I3@" & vbCrLf & "1 WIFE @I4@" & vbCrLf, saved)
+        Assert.DoesNotContain("@I0@", saved)
     End Sub
 
     ' A 'hiding living' export is not the current mode: the Save As after it writes names in full.

@@ -48,8 +48,9 @@ Module TestHelpers
 
     ' Runs click while a timer answers each window the program opens as a user accepting what is
     ' offered: Save in a file dialog, OK or Yes in a title box or message (or the buttons press
-    ' names, split by "|"), else closing it. Returns the windows' titles.
-    Function Answering(ByVal click As Action, Optional ByVal press As String = "Save|OK|Yes") As String
+    ' names, split by "|"), else closing it; name, when given, is typed as a file dialog's file
+    ' name. Returns the windows' titles.
+    Function Answering(ByVal click As Action, Optional ByVal press As String = "Save|OK|Yes", Optional ByVal name As String = "") As String
         Dim seen As String = ""
         Dim tm As New Timer With {.Interval = 200}
         AddHandler tm.Tick, Sub()
@@ -58,6 +59,7 @@ Module TestHelpers
                                         seen &= f.Text & ";"
                                         Dim ok As Button = Nothing
                                         For Each c As Control In f.Controls
+                                            If TypeOf c Is ComboBox AndAlso name <> "" Then c.Text = name
                                             If TypeOf c Is Button AndAlso c.Visible AndAlso Array.IndexOf(Split(press, "|"), c.Text) >= 0 Then ok = c
                                         Next
                                         If ok IsNot Nothing Then ok.PerformClick() Else f.Close()
